@@ -95,6 +95,7 @@ Partial Public Class FrmSYOHN_H_Out_設定
             Me.Close()
             Exit Sub
         End If
+        Me.Enabled = True
 
 #End Region
     End Sub

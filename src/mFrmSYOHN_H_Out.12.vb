@@ -17,7 +17,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt26入荷日付To.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt26入荷日付To.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -76,7 +76,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt27発注日付From.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt27発注日付From.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -102,7 +102,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt27発注日付To.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt27発注日付To.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -147,7 +147,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt28ダミー1From.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt28ダミー1From.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -173,7 +173,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt28ダミー1To.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt28ダミー1To.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -220,7 +220,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt29ダミー2From.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt29ダミー2From.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -244,7 +244,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt29ダミー2To.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt29ダミー2To.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -289,7 +289,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt30ダミー3From.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt30ダミー3From.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -313,7 +313,7 @@ Partial Public Class mFrmSYOHN_H_Out
         'フォーカスのあるコントロールのオブジェクトを取得
         mconCONTROL = Me.ActiveControl
 
-        If mblnChk_Cancel = True Or Me.txt30ダミー3To.WelvolorErrValue = True Then
+        If mblnChk_Cancel = True Or Me.txt30ダミー3To.NnsErrValue = True Then
             'ヘルプ処理中の場合は何もしない
         Else
             '値が空ならデフォルト値をセットする
@@ -481,6 +481,11 @@ Partial Public Class mFrmSYOHN_H_Out
                 subOutData_Set()
                 ' The out flag is raised only after subOutData_Set returns normally.
                 mblnOutFlag = True
+                '設定
+            Case F設定
+                '設定画面はパスワード確認まで使用不可のため、モードレスで開く
+                Dim frm設定 As New FrmSYOHN_H_Out_設定
+                frm設定.Show(Me)
 
         End Select
 

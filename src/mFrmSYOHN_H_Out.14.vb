@@ -216,7 +216,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Fkey(7) = False
         Fkey(8) = False
         Fkey(13) = True
-        Fkey(17) = False
+        Fkey(17) = True
 
         'ファンクションキー表示
         subFkey_Function()

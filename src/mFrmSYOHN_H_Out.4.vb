@@ -110,20 +110,20 @@ Partial Public Class mFrmSYOHN_H_Out
         Me.CntFP.mcntFPintF_FUNC(6) = True
         Me.CntFP.mcntFPstrL_NAME(6) = "F6"
         Me.CntFP.mcntFPstrB_NAME(6) = "即印字"
-        Me.CntFP.mcntFPcolBColor(7) = gcolB即印字
-        Me.CntFP.mcntFPcolFColor(7) = gcolF即印字
+        Me.CntFP.mcntFPcolBColor(6) = gcolB即印字
+        Me.CntFP.mcntFPcolFColor(6) = gcolF即印字
 
         Me.CntFP.mcntFPintF_FUNC(7) = True
         Me.CntFP.mcntFPstrL_NAME(7) = "F7"
         Me.CntFP.mcntFPstrB_NAME(7) = "ＰＤＦ"
-        Me.CntFP.mcntFPcolBColor(8) = gcolBＰＤＦ
-        Me.CntFP.mcntFPcolFColor(8) = gcolFＰＤＦ
+        Me.CntFP.mcntFPcolBColor(7) = gcolBＰＤＦ
+        Me.CntFP.mcntFPcolFColor(7) = gcolFＰＤＦ
 
         Me.CntFP.mcntFPintF_FUNC(8) = True
         Me.CntFP.mcntFPstrL_NAME(8) = "F8"
         Me.CntFP.mcntFPstrB_NAME(8) = "ＣＳＶ"
-        Me.CntFP.mcntFPcolBColor(9) = gcolBＣＳＶ
-        Me.CntFP.mcntFPcolFColor(9) = gcolFＣＳＶ
+        Me.CntFP.mcntFPcolBColor(8) = gcolBＣＳＶ
+        Me.CntFP.mcntFPcolFColor(8) = gcolFＣＳＶ
 
         Me.CntFP.mcntFPintF_FUNC(11) = True
         Me.CntFP.mcntFPstrL_NAME(11) = "F11"
@@ -143,7 +143,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Me.CntFP.mcntFPcolBColor(13) = Color.LightGray
         Me.CntFP.mcntFPcolFColor(13) = Color.Black
 
-        Me.CntFP.mcntFPintF_FUNC(17) = False
+        Me.CntFP.mcntFPintF_FUNC(17) = True
         Me.CntFP.mcntFPstrL_NAME(17) = "F5 "
         Me.CntFP.mcntFPstrB_NAME(17) = "設定"
         Me.CntFP.mcntFPcolBColor(17) = Color.LightGray
@@ -322,6 +322,9 @@ Partial Public Class mFrmSYOHN_H_Out
         mstrSQL = ""
         mstrSQL_Where = ""
 
+        '検索条件の保存（帳票の条件欄）
+        Call sub検索条件設定()
+
         ' Refresh forces the message to paint before the blocking query starts.
         Me.CntFP.mcntFPstrMsg = "抽出中です。"
         Call Me.CntFP.cntsubFP_Disp(5)
@@ -426,7 +429,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                                 ' The count is zero-padded to seven digits, e.g. 1234 becomes
                                 ' "0001234". Counts above 9999999 print in full.
-                                strMsg = strMsg_1 + vbCrLf + strMsg_3 + Format(gDBTable.Rows.Count, "0000000") + strMsg_4 + vbCrLf + strMsg_4 + vbCrLf + strMsg_5
+                                strMsg = strMsg_1 + vbCrLf + strMsg_3 + Format(gDBTable.Rows.Count, "0000000") + strMsg_4 + vbCrLf + strMsg_2 + vbCrLf + strMsg_5
 
                                 ' Any answer other than Yes clears the screen and returns False,
                                 ' so the caller does not select the grid.

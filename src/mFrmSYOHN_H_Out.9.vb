@@ -63,9 +63,9 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' When FncGET_MSG returns False, mcntFPstrMsg keeps whatever text it held before.
                 ' The display, the refocus and the error flag below still happen.
                 If objCommDB.FncGET_MSG(16, 16) = True Then
-                    mcntFPstrMsg = objCommDB.mstrMsg_1
+                    CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
                 End If
-                Call cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(5)
                 ' Focus is sent to the To field whichever side of the range was entered last.
                 Me.txt02時間To.Focus()
                 mblnERR_On = True
@@ -76,8 +76,8 @@ Partial Public Class mFrmSYOHN_H_Out
             Else
                 ' The shared message text is emptied and shown again, so a valid range here also
                 ' blanks any text left by another field's check.
-                mcntFPstrMsg = ""
-                Call cntsubFP_Disp(5)
+                CntFP.mcntFPstrMsg = ""
+                Call CntFP.cntsubFP_Disp(5)
             End If
 
         End If
@@ -214,16 +214,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt03店舗From.Text > Me.txt03店舗To.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt03店舗To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -342,16 +342,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt04大分類From.Text > Me.txt04大分類To.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt04大分類To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -463,16 +463,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt05分類From.Text > Me.txt05分類To.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt05分類To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -586,16 +586,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt06部門From.Text > Me.txt06部門To.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt06部門To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -711,16 +711,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt07仕入From.Text > Me.txt07仕入To.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt07仕入To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False
@@ -837,16 +837,16 @@ Partial Public Class mFrmSYOHN_H_Out
         If Me.txt08メーカーFrom.Text > Me.txt08メーカーTo.Text Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
-                mcntFPstrMsg = objCommDB.mstrMsg_1
+                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(5)
             Me.txt08メーカーTo.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
-            mcntFPstrMsg = ""
-            Call cntsubFP_Disp(5)
+            CntFP.mcntFPstrMsg = ""
+            Call CntFP.cntsubFP_Disp(5)
         End If
 
         mblnChk_Cancel = False

@@ -49,6 +49,9 @@ Partial Public Class mFrmSYOHN_H_Out
 
     Private mintHomeFlag As Integer = 0
 
+    'この画面のコネクション（Load または CommDB が設定するまでは閉じたまま）
+    Private mcnnMate As New OracleConnection()
+
     Public Sub New()
         InitializeComponent()
     End Sub

@@ -1,0 +1,12 @@
+' Stand-in for the suite's monitor detail form: this screen only hands it the connection.
+Imports Oracle.DataAccess.Client
+
+Namespace FrmMonitor
+
+    Public Class mFrmモニター明細
+        Inherits Form
+
+        Public gcnnMate As OracleConnection
+    End Class
+
+End Namespace
