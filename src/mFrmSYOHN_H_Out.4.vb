@@ -13,6 +13,14 @@ Partial Public Class mFrmSYOHN_H_Out
         '-------------------------------------------------------------------------------
         Dim lngCnt As Integer
 
+        'Load で閉じた画面（Mono は閉じた後も Shown を起こす）は何もしない
+        If Me.IsDisposed Then Exit Sub
+        'データベースに接続できなかった時は強制終了
+        If gbln強制終了 Then
+            Me.Close()
+            Exit Sub
+        End If
+
         cntTextBox(1) = Me.txt01日付From
         cntTextBox(2) = Me.txt02時間From
         cntTextBox(3) = Me.txt03店舗From

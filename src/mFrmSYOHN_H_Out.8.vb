@@ -403,11 +403,12 @@ Partial Public Class mFrmSYOHN_H_Out
 			End If
 		End With
 
-		' The reader is opened before the Try, so only errors from deserializing onward reach the
-		' Catch. The file is decoded as Shift_JIS.
-		Dim oreader As New StreamReader(mstrXml画面定義_File, Shift_JIS)
+		' The reader is opened inside the Try, so a missing file reaches the Catch too. The file is
+		' decoded as Shift_JIS.
+		Dim oreader As StreamReader = Nothing
 
 		Try
+			oreader = New StreamReader(mstrXml画面定義_File, Shift_JIS)
 
 			' The conversion into gudt項目Data and the control setup both run inside the Try. A bad
 			' entry anywhere in the layout therefore ends in the Catch below.
@@ -424,7 +425,7 @@ Partial Public Class mFrmSYOHN_H_Out
 					MsgBox(.mstrMsg_1)
 				End If
 			End With
-			oreader.Close()
+			If oreader IsNot Nothing Then oreader.Close()
 			' Any failure while loading or applying the layout closes the screen instead of
 			' leaving it half set up.
 			Me.Close()

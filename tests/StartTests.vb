@@ -28,4 +28,55 @@ Public Class StartTests
               End Sub)
     End Sub
 
+    ''' <summary>Runs act with the INI file strFile changed by edit, and puts the file back afterwards.</summary>
+    Private Sub WithIniChanged(ByVal strFile As String, ByVal edit As Func(Of String, String), ByVal act As Action)
+        Dim strPath As String = IO.Path.Combine(strBin, "INI", strFile)
+        Dim bytOriginal As Byte() = IO.File.ReadAllBytes(strPath)
+        Try
+            If edit Is Nothing Then IO.File.Delete(strPath) Else IO.File.WriteAllText(strPath, edit(IO.File.ReadAllText(strPath)))
+            RunUi(act)
+        Finally
+            IO.File.WriteAllBytes(strPath, bytOriginal)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Start_StoreUnknownToTheMaster_ShowsTheMessageAndCloses()
+        Dim lstMsg As New List(Of String)
+        WithIniChanged("初期設定.xml", Function(s) s.Replace("<Xml店舗>1</Xml店舗>", "<Xml店舗>8</Xml店舗>"),
+                       Sub()
+                           AnswerMessage(lstMsg)
+                           Dim frm = OpenScreen()
+                           Assert.Equal({"初期設定.xmlの店舗をご確認ください。"}, lstMsg)
+                           Assert.False(frm.Visible)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Start_DatabaseUnreachable_ShowsTheMessage()
+        Dim lstMsg As New List(Of String)
+        WithIniChanged("初期設定.xml", Function(s) s.Replace("Port=3306", "Port=1"),
+                       Sub()
+                           ModuleField("gobjCommDB").GetValue(Nothing).mcnnMate.Close()
+                           AnswerMessage(lstMsg)
+                           Dim frm = OpenScreen()
+                           Assert.Equal({"データベースに接続できませんでした。強制終了いたします。"}, lstMsg)
+                           Assert.False(frm.Visible)
+                           '次のテストのため、強制終了フラグを戻す
+                           ModuleField("gbln強制終了").SetValue(Nothing, False)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Start_ScreenDefinitionMissing_ShowsMessage90AndCloses()
+        Dim lstMsg As New List(Of String)
+        WithIniChanged("SYOHN_H_Out.xml", Nothing,
+                       Sub()
+                           AnswerMessage(lstMsg)
+                           Dim frm = OpenScreen()
+                           Assert.Equal({"画面定義ファイル（SYOHN_H_Out.xml）を読み込めませんでした。"}, lstMsg)
+                           Assert.False(frm.Visible)
+                       End Sub)
+    End Sub
+
 End Class

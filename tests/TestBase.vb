@@ -12,6 +12,7 @@ Public MustInherit Class TestBase
     Protected ReadOnly strIni As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "INI", "初期設定.xml")
 
     Protected Sub New()
+        RunUi(AddressOf ClearAnswers)
         If mblnLoaded Then Exit Sub
         Using cnn As New MySqlConnection(fncSetting("Xmlオラクル"))
             cnn.Open()
@@ -21,6 +22,11 @@ Public MustInherit Class TestBase
         End Using
         mblnLoaded = True
     End Sub
+
+    ''' <summary>A variable of the program's module ModSYOHN_H_Out_Main.</summary>
+    Protected Shared Function ModuleField(ByVal strName As String) As Reflection.FieldInfo
+        Return GetType(mFrmSYOHN_H_Out).Assembly.GetType("FrmSYOHN_H_Out.ModSYOHN_H_Out_Main").GetField(strName)
+    End Function
 
     Protected Function fncSetting(ByVal strName As String) As String
         Return XDocument.Load(strIni).Root.Element(strName).Value

@@ -42,6 +42,11 @@ Public Module UiHelper
         If errCaught IsNot Nothing Then Throw New Exception(errCaught.ToString(), errCaught)
     End Sub
 
+    ''' <summary>Forgets the answers a test left unused.</summary>
+    Public Sub ClearAnswers()
+        mAnswers.Clear()
+    End Sub
+
     ''' <summary>The next modal window that opens is handed to answer (in the order given).</summary>
     Public Sub Answer(ByVal answerForm As Action(Of Form))
         mAnswers.Enqueue(answerForm)
