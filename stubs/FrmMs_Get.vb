@@ -51,6 +51,18 @@ Namespace FrmMs_Get
             AddHandler dgvList.CellDoubleClick, Sub() btnOK.PerformClick()
         End Sub
 
+        ''' <summary>Shows the list; afterwards, as Windows does, the box that had the keyboard gets it back.</summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Dim frmCaller As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
+            Dim ctlActive As Control = If(frmCaller Is Nothing, Nothing, frmCaller.ActiveControl)
+            Dim result As DialogResult = MyBase.ShowDialog(frmCaller)
+            If ctlActive IsNot Nothing Then
+                frmCaller.Activate()
+                ctlActive.Focus()
+            End If
+            Return result
+        End Function
+
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             MyBase.OnLoad(e)
             mblnOutFlag = False
@@ -77,6 +89,15 @@ Namespace FrmMs_Get
             End Using
             dgvList.DataSource = dtbList
         End Sub
+
+        ' Enter picks the current row, as the list would otherwise move down one.
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If keyData = Keys.Enter Then
+                btnOK.PerformClick()
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
 
         Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
             If dgvList.CurrentRow Is Nothing Then Exit Sub

@@ -65,6 +65,24 @@ Public MustInherit Class TestBase
         Pump(100)
     End Sub
 
+    ''' <summary>A key pressed on control ctl (the form sees it first, as KeyPreview is on).</summary>
+    Protected Sub KeyDown(ByVal ctl As Control, ByVal keyData As Keys)
+        ctl.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {New KeyEventArgs(keyData)})
+        Pump(100)
+    End Sub
+
+    Protected Sub KeyUp(ByVal ctl As Control, ByVal keyData As Keys)
+        ctl.GetType().GetMethod("OnKeyUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {New KeyEventArgs(keyData)})
+        Pump(100)
+    End Sub
+
+    ''' <summary>Sets the condition boxes given as name, text, name, text ...</summary>
+    Protected Sub SetConditions(ByVal frm As Form, ParamArray strPairs() As String)
+        For intI As Integer = 0 To strPairs.Length - 1 Step 2
+            Txt(frm, strPairs(intI)).Text = strPairs(intI + 1)
+        Next
+    End Sub
+
     ''' <summary>Answers the next message box with the button captioned strButton and keeps its text.</summary>
     Protected Sub AnswerMessage(ByVal lstTexts As List(Of String), Optional ByVal strButton As String = "OK")
         Answer(Sub(f)
