@@ -92,6 +92,8 @@ Partial Public Class FrmSYOHN_H_Out_設定
         ' including a cancelled dialog, ends the screen.
         If gobjPassWord.mintPassWord <> gintIniSuperPassWord Then
             Call MsgBox("パスワードが違います。処理を終了します。")
+            '使用不可のままでは Mono が閉じないため、閉じる直前に戻す
+            Me.Enabled = True
             Me.Close()
             Exit Sub
         End If

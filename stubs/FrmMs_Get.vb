@@ -51,20 +51,8 @@ Namespace FrmMs_Get
             AddHandler dgvList.CellDoubleClick, Sub() btnOK.PerformClick()
         End Sub
 
-        ''' <summary>Shows the list; afterwards, as Windows does, the box that had the keyboard gets it back.</summary>
+        ''' <summary>Lists master mintInMaster; afterwards, as Windows does, the box that had the keyboard gets it back.</summary>
         Public Shadows Function ShowDialog() As DialogResult
-            Dim frmCaller As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
-            Dim ctlActive As Control = If(frmCaller Is Nothing, Nothing, frmCaller.ActiveControl)
-            Dim result As DialogResult = MyBase.ShowDialog(frmCaller)
-            If ctlActive IsNot Nothing Then
-                frmCaller.Activate()
-                ctlActive.Focus()
-            End If
-            Return result
-        End Function
-
-        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-            MyBase.OnLoad(e)
             mblnOutFlag = False
             Dim strFrom As String
             Select Case mintInMaster
@@ -88,7 +76,15 @@ Namespace FrmMs_Get
                 dtbList.Load(rdr)
             End Using
             dgvList.DataSource = dtbList
-        End Sub
+            Dim frmCaller As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f IsNot Me AndAlso f.Visible)
+            Dim ctlActive As Control = If(frmCaller Is Nothing, Nothing, frmCaller.ActiveControl)
+            Dim result As DialogResult = MyBase.ShowDialog(frmCaller)
+            If ctlActive IsNot Nothing Then
+                frmCaller.Activate()
+                ctlActive.Focus()
+            End If
+            Return result
+        End Function
 
         ' Enter picks the current row, as the list would otherwise move down one.
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean

@@ -29,11 +29,12 @@ Namespace FrmPassWord
             AddHandler txtPassWord.KeyPress, Sub(s, e) e.Handled = Not Char.IsDigit(e.KeyChar) AndAlso Not Char.IsControl(e.KeyChar)
         End Sub
 
-        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-            MyBase.OnLoad(e)
+        ''' <summary>Asks for the password anew each time.</summary>
+        Public Shadows Function ShowDialog() As DialogResult
             mintPassWord = Integer.MinValue
             txtPassWord.Text = ""
-        End Sub
+            Return MyBase.ShowDialog()
+        End Function
 
         Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
             If txtPassWord.Text = "" OrElse Not IsNumeric(txtPassWord.Text) Then Exit Sub

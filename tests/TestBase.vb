@@ -97,7 +97,7 @@ Public MustInherit Class TestBase
                    If strFile Is Nothing Then
                        AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
                    Else
-                       AllControls(f).OfType(Of ComboBox)().First(Function(c) c.Text.Contains(".")).Text = strFile
+                       AllControls(f).OfType(Of ComboBox)().First(Function(c) c.Text.Contains(".") AndAlso Not c.Text.Contains("*")).Text = strFile
                        AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
                    End If
                End Sub)

@@ -11,6 +11,7 @@ Public Module UiHelper
     Private ReadOnly mAnswers As New Queue(Of Action(Of Form))
     Private mTimer As Windows.Forms.Timer
     Private ReadOnly mAnswered As New HashSet(Of Form)
+    Private mErrAnswer As Exception
 
     Private Function fncStartThread() As Thread
         Dim thread As New Thread(Sub()
@@ -30,7 +31,9 @@ Public Module UiHelper
         Using done As New ManualResetEventSlim()
             mQueue.Add(Sub()
                            Try
+                               mErrAnswer = Nothing
                                act()
+                               If mErrAnswer IsNot Nothing Then Throw mErrAnswer
                            Catch ex As Exception
                                errCaught = ex
                            Finally
@@ -63,7 +66,13 @@ Public Module UiHelper
             If frm.Modal AndAlso frm.Visible AndAlso Not mAnswered.Contains(frm) Then
                 mAnswered.Add(frm)
                 AddHandler frm.FormClosed, Sub() mAnswered.Remove(frm)
-                mAnswers.Dequeue()(frm)
+                Try
+                    mAnswers.Dequeue()(frm)
+                Catch ex As Exception
+                    ' A failed answer closes the window, so that the test ends instead of waiting.
+                    If mErrAnswer Is Nothing Then mErrAnswer = ex
+                    frm.Close()
+                End Try
                 Exit Sub
             End If
         Next
