@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Builds and runs the tests: MariaDB started and loaded from db/, the xunit console runner under
+# Mono on an Xvfb screen. Prints "N passed, N failed" last.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+db/start.sh
+dotnet build tests/FrmSYOHNHOut.Tests.vbproj -nologo -v q
+cd tests/bin/Debug/net48
+status=0
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1024x768x24" mono xunit.console.exe FrmSYOHNHOut.Tests.dll \
+  -noappdomain -parallel none | tee run.log || status=$?
+awk -F'[:,]' '/Total:/ { print $2 - $4 - $6 - $8 " passed, " $4 + $6 " failed, " $8 + 0 " skipped" }' run.log
+exit "$status"
