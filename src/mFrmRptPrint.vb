@@ -1,5 +1,3 @@
-Imports GrapeCity.ActiveReports.Export.Pdf.Section
-
 ''' <summary>
 ''' 帳票出力画面：gintPrintType に従い、プレビュー・プリンター・ＰＤＦへ出力します。
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports GrapeCity.ActiveReports
-
 ''' <summary>
 ''' 商品発注マスタ一覧表：検索結果（gDBTable）と検索条件（gPara基本）を印字します。
 ''' </summary>

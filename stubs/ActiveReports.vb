@@ -2,8 +2,6 @@
 ' text, laid out in pages; a viewer that shows the pages; a PDF export that hands the writing on
 ' to PDFsharp with the IPA Gothic font; and a printer that is a folder, PRINTER beside the
 ' program, holding one text file per print job.
-Imports System.IO
-Imports GrapeCity.ActiveReports.Document.Section
 
 Namespace GrapeCity.ActiveReports
 
@@ -29,8 +27,8 @@ Namespace GrapeCity.ActiveReports
         Public ReadOnly PageHeader As New Section()
         Public ReadOnly Detail As New Section()
         Public ReadOnly PageFooter As New Section()
-        ''' <summary>Lines a page holds, header and footer included.</summary>
-        Public LinesPerPage As Integer = 60
+        ''' <summary>Lines an A4 page holds, header and footer included.</summary>
+        Private Const LinesPerPage As Integer = 60
         Public Event ReportStart As EventHandler
         Public Event FetchData(ByVal sender As Object, ByVal eArgs As FetchEventArgs)
 

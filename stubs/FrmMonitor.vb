@@ -1,5 +1,4 @@
 ' Stand-in for the suite's monitor detail form: this screen only hands it the connection.
-Imports Oracle.DataAccess.Client
 
 Namespace FrmMonitor
 

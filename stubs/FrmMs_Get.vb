@@ -1,6 +1,5 @@
 ' Stand-in for the suite's master lookup dialog: lists code and name of master mintInMaster for
 ' company mintInKaisya and hands back the row the user picks.
-Imports Oracle.DataAccess.Client
 
 Namespace FrmMs_Get
 

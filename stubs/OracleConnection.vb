@@ -3,7 +3,6 @@
 Namespace Oracle.DataAccess.Client
 
     Public Class OracleConnection
-        Implements IDisposable
 
         Private ReadOnly mcnnMySql As New MySqlConnection()
 
@@ -38,10 +37,6 @@ Namespace Oracle.DataAccess.Client
             Next
             Return cmd
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            mcnnMySql.Dispose()
-        End Sub
     End Class
 
 End Namespace

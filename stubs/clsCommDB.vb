@@ -1,8 +1,6 @@
 ' Stand-in for the suite's common DB class clsCommDB.mclsCommDB: the settings in INI\初期設定.xml,
 ' the connection, the server's date and time, the message table, the save dialog with its CSV
 ' lines, and the log.
-Imports System.IO
-Imports Oracle.DataAccess.Client
 
 Namespace clsCommDB
 

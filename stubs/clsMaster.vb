@@ -1,7 +1,6 @@
 ' Stand-ins for the suite's master classes (store, category, department, supplier, maker, class,
 ' product, staff, register, customer, name, system and set-product masters): each reads its own
 ' table for the company set in mintKAISYA.
-Imports Oracle.DataAccess.Client
 
 Namespace clsMaster
 

@@ -1,5 +1,3 @@
-Imports MySqlConnector
-
 ''' <summary>J7: F8 writes the search result to a CSV file.</summary>
 Public Class CsvTests
     Inherits TestBase

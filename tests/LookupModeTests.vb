@@ -1,5 +1,3 @@
-Imports MySqlConnector
-
 ''' <summary>J13: a calling program opens the screen in lookup mode and gets the chosen row back.</summary>
 Public Class LookupModeTests
     Inherits TestBase

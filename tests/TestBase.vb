@@ -1,5 +1,3 @@
-Imports MySqlConnector
-
 ''' <summary>
 ''' Opens the screen the way the program's start does (a new mFrmSYOHN_H_Out shown on the UI
 ''' thread, against the database loaded with data.sql and the shipped INI files), and presses its

@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ''' <summary>
 ''' Runs every test on one UI thread, answers the modal dialogs a test expects, and finds the
 ''' screen's controls by name.
