@@ -14,12 +14,15 @@ Public Class rptSYOHN_H_Out
 
     Private mintRow As Integer
 
-    Private Sub rptSYOHN_H_Out_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
-        mintRow = 0
-        gcntFP.mcntFPintPbar(0) = gDBTable.Rows.Count
+    Public Sub New()
         AddHandler PageHeader.Format, AddressOf PageHeader_Format
         AddHandler Detail.Format, AddressOf Detail_Format
         AddHandler PageFooter.Format, AddressOf PageFooter_Format
+    End Sub
+
+    Private Sub rptSYOHN_H_Out_ReportStart(ByVal sender As Object, ByVal e As EventArgs) Handles Me.ReportStart
+        mintRow = 0
+        gcntFP.mcntFPintPbar(0) = gDBTable.Rows.Count
     End Sub
 
     Private Sub PageHeader_Format(ByVal sender As Object, ByVal e As EventArgs)
