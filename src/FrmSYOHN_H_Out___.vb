@@ -98,6 +98,9 @@ Partial Public Class FrmSYOHN_H_Out_設定
             Exit Sub
         End If
         Me.Enabled = True
+        '使用不可で作った窓はキーボードを受け取らないため、作り直して前面にする
+        Me.RecreateHandle()
+        Me.Activate()
 
 #End Region
     End Sub

@@ -16,14 +16,17 @@ Public Class SettingsTests
     End Function
 
     <Fact>
-    Public Sub Settings_RightPassword_ScreenIsUsableAndF1ClosesIt()
+    Public Sub Settings_RightPassword_ScreenHoldsTheKeyboardAndF1ClosesOnlyIt()
         RunUi(Sub()
                   Dim frm = OpenScreen()
                   Dim frmSettings = OpenSettings(frm, fncSetting("XmlSuperPassWord"))
                   Assert.True(frmSettings.Enabled)
+                  Assert.Same(frmSettings, Form.ActiveForm)
                   Assert.Equal("終了", Panel(frmSettings).mcntFPstrB_NAME(1))
-                  Press(frmSettings, 1)
+                  ' F1 goes to the form that holds the keyboard, as a key press does.
+                  KeyDown(Form.ActiveForm, Keys.F1)
                   Assert.Empty(Application.OpenForms.OfType(Of FrmSYOHN_H_Out_設定)())
+                  Assert.Contains(frm, Application.OpenForms.Cast(Of Form)())
                   Press(frm, 1)
               End Sub)
     End Sub
