@@ -54,10 +54,10 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
 
-        ' The range test compares the two Text values as strings, not as numbers, so it follows
-        ' numeric order only when both sides have the same number of digits. It runs after the
-        ' home-position restore and even when the cancel branch was taken above.
-        If txt09クラスFrom.Text > txt09クラスTo.Text Then
+        ' The range test compares the two codes as numbers. It runs after the home-position
+        ' restore, but not when the cancel branch was taken above.
+        If mblnChk_Cancel Then
+        ElseIf Val(txt09クラスFrom.Text) > Val(txt09クラスTo.Text) Then
 
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
@@ -241,10 +241,11 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
 
-        ' This is the same string-based range test as for class. It is checked only when the To
+        ' This is the same numeric range test as for class. It is checked only when the To
         ' field is left, so raising the From value above To is caught here, not in the From
         ' handler.
-        If txt10商品From.Text > txt10商品To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(txt10商品From.Text) > Val(txt10商品To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
@@ -340,7 +341,8 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         ' The From handler runs no range test. Order is checked only when the To field is left.
-        If txt11担当From.Text > txt11担当To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(txt11担当From.Text) > Val(txt11担当To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
@@ -453,9 +455,9 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
 
-        ' This is a string comparison of up to 13-digit codes; numeric order holds only for equal
-        ' lengths.
-        If txt12顧客From.Text > txt12顧客To.Text Then
+        ' Codes of up to 13 digits are compared as numbers.
+        If mblnChk_Cancel Then
+        ElseIf Val(txt12顧客From.Text) > Val(txt12顧客To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
                 If .FncGET_MSG(16, 16) Then
@@ -510,7 +512,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             ' Unlike the class, product, staff and customer To handlers, this range test sits
             ' inside the non-cancel branch, so a cancel or an NnsErrValue skips it.
-            If txt13客層From.Text > txt13客層To.Text Then
+            If Val(txt13客層From.Text) > Val(txt13客層To.Text) Then
 
                 'ｴﾗｰﾒｯｾｰｼﾞ表示
                 With gobjCommDB
@@ -568,7 +570,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             ' As for customer type, the range test is skipped on cancel or NnsErrValue; when the
             ' blank default was just filled in, the test runs against that default.
-            If txt14酒級From.Text > txt14酒級To.Text Then
+            If Val(txt14酒級From.Text) > Val(txt14酒級To.Text) Then
                 'ｴﾗｰﾒｯｾｰｼﾞ表示
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) Then

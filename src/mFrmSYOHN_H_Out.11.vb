@@ -106,12 +106,12 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
         '開始CD＞終了CDのとき
         'ワーニングメッセージ
-        If Me.txt15レジ番号From.Text > Me.txt15レジ番号To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt15レジ番号From.Text) > Val(Me.txt15レジ番号To.Text) Then
 
-            ' Reached on every path, including cancel, input error and home flag, because the
-            ' check sits outside the If above. The comparison is of text, character by character,
-            ' so it follows numeric order only when both values have the same width. For example,
-            ' "0200" is less than "1000", but "200" is greater than "1000".
+            ' Reached on every path but cancel, including input error and home flag, because the
+            ' check sits outside the If above. The codes are compared as numbers, so "200" is less
+            ' than "1000".
             With gobjCommDB
                 ' When no message is found, mcntFPstrMsg keeps its previous text, and that text is
                 ' what the display shows.
@@ -157,8 +157,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ElseIf Me.txt16棚番号From.Text = Nothing Then
 
-            ' The default is written without padding, e.g. 5 becomes "5". This matters for the
-            ' text comparison made later in the To handler.
+            ' The default is written without padding, e.g. 5 becomes "5".
             Me.txt16棚番号From.Text = CStr(gudt項目Data(16).mlngInitFrom)
 
             Me.txt16棚番号From.Focus()
@@ -197,10 +196,9 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt16棚番号From.Text > Me.txt16棚番号To.Text Then
+            If Val(Me.txt16棚番号From.Text) > Val(Me.txt16棚番号To.Text) Then
 
-                ' Same text comparison as the register range: values of unequal width order by
-                ' their first differing character.
+                ' Same numeric comparison as the register range.
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
@@ -272,7 +270,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt17端末番号From.Text > Me.txt17端末番号To.Text Then
+            If Val(Me.txt17端末番号From.Text) > Val(Me.txt17端末番号To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -346,7 +344,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt18区分From.Text > Me.txt18区分To.Text Then
+            If Val(Me.txt18区分From.Text) > Val(Me.txt18区分To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -420,7 +418,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt19振替区分From.Text > Me.txt19振替区分To.Text Then
+            If Val(Me.txt19振替区分From.Text) > Val(Me.txt19振替区分To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -494,7 +492,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt20伝票番号From.Text > Me.txt20伝票番号To.Text Then
+            If Val(Me.txt20伝票番号From.Text) > Val(Me.txt20伝票番号To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -568,7 +566,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt21特売From.Text > Me.txt21特売To.Text Then
+            If Val(Me.txt21特売From.Text) > Val(Me.txt21特売To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -642,7 +640,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '開始CD＞終了CDのとき
             'ワーニングメッセージ
-            If Me.txt22委託From.Text > Me.txt22委託To.Text Then
+            If Val(Me.txt22委託From.Text) > Val(Me.txt22委託To.Text) Then
 
                 With gobjCommDB
                     If .FncGET_MSG(16, 16) = True Then
@@ -777,10 +775,11 @@ Partial Public Class mFrmSYOHN_H_Out
 
         '開始CD＞終了CDのとき
         'ワーニングメッセージ
-        If Me.txt23移動先店舗From.Text > Me.txt23移動先店舗To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt23移動先店舗From.Text) > Val(Me.txt23移動先店舗To.Text) Then
 
             ' As with the register range, this check is outside the If above. It therefore also
-            ' runs after the home-flag, cancel and input-error paths.
+            ' runs after the home-flag and input-error paths, but not after a cancel.
             With gobjCommDB
                 If .FncGET_MSG(16, 16) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1

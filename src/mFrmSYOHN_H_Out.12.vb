@@ -187,7 +187,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 End If
 
                 '範囲チェック
-                If Me.txt28ダミー1From.Text > Me.txt28ダミー1To.Text Then
+                If Val(Me.txt28ダミー1From.Text) > Val(Me.txt28ダミー1To.Text) Then
                     'メッセージ取得
                     With gobjCommDB
                         If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
@@ -256,7 +256,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 End If
 
                 '範囲チェック
-                If Me.txt29ダミー2From.Text > Me.txt29ダミー2To.Text Then
+                If Val(Me.txt29ダミー2From.Text) > Val(Me.txt29ダミー2To.Text) Then
                     'メッセージ取得
                     With gobjCommDB
                         If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
@@ -325,7 +325,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 End If
 
                 '範囲チェック
-                If Me.txt30ダミー3From.Text > Me.txt30ダミー3To.Text Then
+                If Val(Me.txt30ダミー3From.Text) > Val(Me.txt30ダミー3To.Text) Then
                     'メッセージ取得
                     With gobjCommDB
                         If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
@@ -449,6 +449,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' mFrmRptPrint serves preview, printer and PDF alike; only gintPrintType, set just
                 ' before ShowDialog, differs between them.
                 frmNew.ShowDialog()
+                frmNew.Dispose()
                 frmNew = Nothing
 
                 '７．印刷
@@ -457,6 +458,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 'プリンターへ印刷
                 gintPrintType = e_PrintType.Printer
                 frmNew.ShowDialog()
+                frmNew.Dispose()
                 frmNew = Nothing
 
                 '８．ＰＤＦ書出し
@@ -468,6 +470,7 @@ Partial Public Class mFrmSYOHN_H_Out
                     ' accepted with status 0.
                     gintPrintType = 3
                     frmNew.ShowDialog()
+                    frmNew.Dispose()
                     frmNew = Nothing
                 End If
 
@@ -503,6 +506,7 @@ Partial Public Class mFrmSYOHN_H_Out
             .DisplayMember = "NM"
         End With
         With cbo09クラス_T
+            .BindingContext = New BindingContext()
             .DataSource = gdtbClass
             .DisplayMember = "NM"
         End With
@@ -541,9 +545,9 @@ Partial Public Class mFrmSYOHN_H_Out
         ' bound to that same table in its row order.
         drSelect = gdtbClass.Rows(Me.cbo09クラス_F.SelectedIndex)
         With Me.cbo09クラス_F
-            ' The bounds are restored here as well, because focus leaves the combo right after a
-            ' committed pick.
-            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            ' The bounds are restored here as well when the pick came from the open list, because
+            ' focus leaves the combo right after a committed pick.
+            If .DroppedDown Then .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
             .Refresh()
         End With
         ' The "####0" mask drops leading zeros: a CD of 00042 shows as 42, and 0 stays 0.
@@ -578,7 +582,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         drSelect = gdtbClass.Rows(Me.cbo09クラス_T.SelectedIndex)
         With Me.cbo09クラス_T
-            .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveClassLeft, .Top, intSaveClassSize, .Height)
             .Refresh()
         End With
         Me.txt09クラスTo.Text = Format(CInt(drSelect("CD")), "####0")
@@ -592,12 +596,13 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Public Sub subコンボボックスデータ設定()
         ' Only items whose flag is Increace get their From/To combos bound; the indexes 3 to 9
-        ' match items 03 to 09.
+        ' match items 03 to 09. Each To combo keeps its own position in a BindingContext of its own.
         With gudt項目Data(3)
 
             If .mintFlag = e_IncDec.Increace Then
                 cbo03店舗_F.DataSource = gdtbTenpo
                 cbo03店舗_F.DisplayMember = "NM"
+                cbo03店舗_T.BindingContext = New BindingContext()
                 cbo03店舗_T.DataSource = gdtbTenpo
                 cbo03店舗_T.DisplayMember = "NM"
             End If
@@ -607,6 +612,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo04大分類_F.DataSource = gdtbDbnri
                 cbo04大分類_F.DisplayMember = "NM"
+                cbo04大分類_T.BindingContext = New BindingContext()
                 cbo04大分類_T.DataSource = gdtbDbnri
                 cbo04大分類_T.DisplayMember = "NM"
             End If
@@ -616,6 +622,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo05分類_F.DataSource = gdtbBunri
                 cbo05分類_F.DisplayMember = "NM"
+                cbo05分類_T.BindingContext = New BindingContext()
                 cbo05分類_T.DataSource = gdtbBunri
                 cbo05分類_T.DisplayMember = "NM"
             End If
@@ -625,6 +632,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo06部門_F.DataSource = gdtbBumon
                 cbo06部門_F.DisplayMember = "NM"
+                cbo06部門_T.BindingContext = New BindingContext()
                 cbo06部門_T.DataSource = gdtbBumon
                 cbo06部門_T.DisplayMember = "NM"
             End If
@@ -635,6 +643,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo07仕入_F.DataSource = gdtbSiire
                 cbo07仕入_F.DisplayMember = "NM"
+                cbo07仕入_T.BindingContext = New BindingContext()
                 cbo07仕入_T.DataSource = gdtbSiire
                 cbo07仕入_T.DisplayMember = "NM"
             End If
@@ -644,6 +653,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo08メーカー_F.DataSource = gdtbMaker
                 cbo08メーカー_F.DisplayMember = "NM"
+                cbo08メーカー_T.BindingContext = New BindingContext()
                 cbo08メーカー_T.DataSource = gdtbMaker
                 cbo08メーカー_T.DisplayMember = "NM"
             End If
@@ -653,6 +663,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If .mintFlag = e_IncDec.Increace Then
                 cbo09クラス_F.DataSource = gdtbClass
                 cbo09クラス_F.DisplayMember = "NM"
+                cbo09クラス_T.BindingContext = New BindingContext()
                 cbo09クラス_T.DataSource = gdtbClass
                 cbo09クラス_T.DisplayMember = "NM"
             End If
@@ -823,6 +834,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With cbo08メーカー_T
+            .BindingContext = New BindingContext()
             .DataSource = gdtbMaker
             .DisplayMember = "NM"
         End With
@@ -858,9 +870,9 @@ Partial Public Class mFrmSYOHN_H_Out
         ' bound to that same table in its row order.
         drSelect = gdtbMaker.Rows(Me.cbo08メーカー_F.SelectedIndex)
         With Me.cbo08メーカー_F
-            .SetBounds(intSaveMakerLeft, .Top, intSaveMakerSize, .Height)
-            ' The bounds are restored here as well, because focus leaves the combo right after a
-            ' committed pick.
+            If .DroppedDown Then .SetBounds(intSaveMakerLeft, .Top, intSaveMakerSize, .Height)
+            ' The bounds are restored here as well when the pick came from the open list, because
+            ' focus leaves the combo right after a committed pick.
             .Refresh()
         End With
         ' The "####0" mask drops leading zeros from the maker code: 00042 shows as 42.

@@ -17,8 +17,8 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbMaker.Rows(cbo08メーカー_T.SelectedIndex)
 
         With Me.cbo08メーカー_T
-            ' Puts back the bounds saved when the list was opened, before the text is written.
-            .SetBounds(Me.intSaveMakerLeft, .Top, Me.intSaveMakerSize, .Height)
+            ' Puts back the bounds saved when this list was opened, before the text is written.
+            If .DroppedDown Then .SetBounds(Me.intSaveMakerLeft, .Top, Me.intSaveMakerSize, .Height)
             .Refresh()
         End With
 
@@ -41,15 +41,15 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subCbo07仕入_FT_Set()
 
-        ' From and To are bound to the same table, so under the form's BindingContext they share
-        ' one current position. Choosing in one list also moves the entry shown in the other, but
-        ' only the list that raised the event writes its code and name.
+        ' From and To are bound to the same table. The To list has a BindingContext of its own, so
+        ' each list keeps its own current position and choosing in one does not move the other.
         With Me.cbo07仕入_F
             .DataSource = ModSYOHN_H_Out_Main.gdtbSiire
             .DisplayMember = "NM"
         End With
 
         With Me.cbo07仕入_T
+            .BindingContext = New BindingContext()
             .DataSource = ModSYOHN_H_Out_Main.gdtbSiire
             .DisplayMember = "NM"
         End With
@@ -96,9 +96,10 @@ Partial Public Class mFrmSYOHN_H_Out
 
         Dim wDR As DataRow = gdtbSiire.Rows(cbo07仕入_F.SelectedIndex)
 
-        ' Restoring here as well as on close does no harm, because both use the same saved values.
+        ' Restoring here as well as on close does no harm while the list is open, because both use
+        ' the same saved values. A change made with the list closed keeps the bounds as they are.
         With Me.cbo07仕入_F
-            .SetBounds(intSaveSiireLeft, .Top, intSaveSiireSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveSiireLeft, .Top, intSaveSiireSize, .Height)
             .Refresh()
         End With
 
@@ -138,7 +139,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbSiire.Rows(cbo07仕入_T.SelectedIndex)
 
         With Me.cbo07仕入_T
-            .SetBounds(intSaveSiireLeft, .Top, intSaveSiireSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveSiireLeft, .Top, intSaveSiireSize, .Height)
             .Refresh()
         End With
 
@@ -166,6 +167,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With Me.cbo05分類_T
+            .BindingContext = New BindingContext()
             .DataSource = ModSYOHN_H_Out_Main.gdtbBunri
             .DisplayMember = "NM"
         End With
@@ -202,7 +204,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbBunri.Rows(cbo05分類_F.SelectedIndex)
 
         With Me.cbo05分類_F
-            .SetBounds(intSaveBunriLeft, .Top, intSaveBunriSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveBunriLeft, .Top, intSaveBunriSize, .Height)
             .Refresh()
         End With
 
@@ -241,7 +243,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbBunri.Rows(cbo05分類_T.SelectedIndex)
 
         With Me.cbo05分類_T
-            .SetBounds(intSaveBunriLeft, .Top, intSaveBunriSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveBunriLeft, .Top, intSaveBunriSize, .Height)
             .Refresh()
         End With
 
@@ -265,6 +267,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With Me.cbo04大分類_T
+            .BindingContext = New BindingContext()
             .DataSource = ModSYOHN_H_Out_Main.gdtbDbnri
             .DisplayMember = "NM"
         End With
@@ -303,7 +306,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbDbnri.Rows(cbo04大分類_F.SelectedIndex)
 
         With Me.cbo04大分類_F
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
             .Refresh()
         End With
 
@@ -341,7 +344,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbDbnri.Rows(cbo04大分類_T.SelectedIndex)
 
         With Me.cbo04大分類_T
-            .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveDbnriLeft, .Top, intsaveDbnriSize, .Height)
             .Refresh()
         End With
 
@@ -365,6 +368,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With Me.cbo03店舗_T
+            .BindingContext = New BindingContext()
             .DataSource = ModSYOHN_H_Out_Main.gdtbTenpo
             .DisplayMember = "NM"
         End With
@@ -403,7 +407,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbTenpo.Rows(cbo03店舗_F.SelectedIndex)
 
         With Me.cbo03店舗_F
-            .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoSize, .Height)
             .Refresh()
         End With
 
@@ -441,7 +445,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim wDR As DataRow = gdtbTenpo.Rows(cbo03店舗_T.SelectedIndex)
 
         With Me.cbo03店舗_T
-            .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoSize, .Height)
+            If .DroppedDown Then .SetBounds(intSaveTenpoLeft, .Top, intSaveTenpoSize, .Height)
             .Refresh()
         End With
 

@@ -104,8 +104,8 @@ Partial Public Class mFrmSYOHN_H_Out
         txt02時間To.Text = Format(CInt(Mid(gintSTART_Time, 1, 4)), "00:00")
 
         '店舗
-        If gintIni店舗 = 99999 Then
-            ' The To side tests only 99999, unlike the From side, which also tests 0.
+        If gintIni店舗 = 99999 Or gintIni店舗 = 0 Then
+            ' As on the From side, 99999 or 0 means no fixed store.
             txt03店舗To.Text = gudt項目Data(3).mlngInitTo
         Else
             txt03店舗To.Text = gintIni店舗

@@ -228,8 +228,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         '入力文字数
                         txt02時間From.NnsMaxByte = .mintNnsMaxByte
                         txt02時間To.NnsMaxByte = .mintNnsMaxByte
-                        txt02時間From.NnsMaxByte = .mintNnsMaxByte
-                        txt02時間To.NnsMaxByte = .mintNnsMaxByte
+                        txt02時間From.MaxLength = .mintNnsMaxByte
+                        txt02時間To.MaxLength = .mintNnsMaxByte
                         ' Both time boxes carry Tag 2. No configured default text is written for
                         ' this field.
                         txt02時間From.Tag = 2
@@ -392,6 +392,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt04大分類To.Left = .mintPosX + C_Left_ToTx
                         cbo04大分類_T.Left = .mintPosX + C_Left_ToCm
                         lbl04大分類NmTo.Left = .mintPosX + C_Left_ToNm
+                        lbl04大分類Note.Left = .mintPosX + C_Left_FrTx
                         ' コントロール配置
                         lbl04大分類.Top = .mintPosY
                         txt04大分類From.Top = .mintPosY
@@ -513,8 +514,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt05分類To.Left = .mintPosX + C_Left_ToTx
                         cbo05分類_T.Left = .mintPosX + C_Left_ToCm
                         lbl05分類NmTo.Left = .mintPosX + C_Left_ToNm
-                        ' Unlike the main category row, this case also places the note label under
-                        ' the From box.
+                        ' The note label goes under the From box, as in the main category row.
                         lbl05分類Note.Left = .mintPosX + C_Left_FrTx
                         ' コントロール配置
                         lbl05分類.Top = .mintPosY

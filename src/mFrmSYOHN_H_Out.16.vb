@@ -25,6 +25,7 @@ Partial Public Class mFrmSYOHN_H_Out
             .DisplayMember = "NM"
         End With
         With Me.cbo06部門_T
+            .BindingContext = New BindingContext()
             .DataSource = gdtbBumon
             .DisplayMember = "NM"
         End With
@@ -65,9 +66,10 @@ Partial Public Class mFrmSYOHN_H_Out
         ' Reads the chosen row by position, so the list order must match gdtbBumon row order.
         wkDataRow = gdtbBumon.Rows(Me.cbo06部門_F.SelectedIndex)
         With Me.cbo06部門_F
-            ' Bounds are restored here as well as on close, so the combo is back at its own size
-            ' before focus moves. Applying the same saved values twice gives the same bounds.
-            .SetBounds(Me.intSaveBumonLeft, .Top, _
+            ' While the list is open, bounds are restored here as well as on close, so the combo is
+            ' back at its own size before focus moves. Applying the same saved values twice gives the
+            ' same bounds.
+            If .DroppedDown Then .SetBounds(Me.intSaveBumonLeft, .Top, _
                        Me.intSaveBumonSize, .Height)
             .Refresh()
         End With
@@ -102,7 +104,7 @@ Partial Public Class mFrmSYOHN_H_Out
 #End Region
         wkDataRow = gdtbBumon.Rows(Me.cbo06部門_T.SelectedIndex)
         With Me.cbo06部門_T
-            .SetBounds(Me.intSaveBumonLeft, .Top, _
+            If .DroppedDown Then .SetBounds(Me.intSaveBumonLeft, .Top, _
                        Me.intSaveBumonSize, .Height)
             .Refresh()
         End With

@@ -208,10 +208,10 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
 
-        ' This range check sits outside the cancel and home-search branches, so it runs on every
-        ' exit from the field, even right after a value was copied from mstrCd or while
-        ' mblnChk_Cancel was set. It compares the two Text values as strings, not as numbers.
-        If Me.txt03店舗From.Text > Me.txt03店舗To.Text Then
+        ' This range check sits outside the home-search branch, so it also runs right after a
+        ' value was copied from mstrCd. A cancelled exit skips it. The codes are compared as numbers.
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt03店舗From.Text) > Val(Me.txt03店舗To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
@@ -339,7 +339,8 @@ Partial Public Class mFrmSYOHN_H_Out
 
         End If
 
-        If Me.txt04大分類From.Text > Me.txt04大分類To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt04大分類From.Text) > Val(Me.txt04大分類To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
@@ -460,7 +461,8 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
 
-        If Me.txt05分類From.Text > Me.txt05分類To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt05分類From.Text) > Val(Me.txt05分類To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
@@ -583,7 +585,8 @@ Partial Public Class mFrmSYOHN_H_Out
 
         End If
 
-        If Me.txt06部門From.Text > Me.txt06部門To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt06部門From.Text) > Val(Me.txt06部門To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
@@ -708,7 +711,8 @@ Partial Public Class mFrmSYOHN_H_Out
 
         End If
 
-        If Me.txt07仕入From.Text > Me.txt07仕入To.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt07仕入From.Text) > Val(Me.txt07仕入To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
@@ -834,7 +838,8 @@ Partial Public Class mFrmSYOHN_H_Out
 
         End If
 
-        If Me.txt08メーカーFrom.Text > Me.txt08メーカーTo.Text Then
+        If mblnChk_Cancel Then
+        ElseIf Val(Me.txt08メーカーFrom.Text) > Val(Me.txt08メーカーTo.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
             If objCommDB.FncGET_MSG(16, 16) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1

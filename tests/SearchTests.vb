@@ -19,6 +19,9 @@ Public Class SearchTests
                   Enter(frm, "txt06部門To", "30", "txt07仕入From")
                   Assert.Equal("", Panel(frm).mcntFPstrMsg)
                   Assert.Equal("日配", Ctl(Of Label)(frm, "lbl06部門NmTo").Text)
+                  Enter(frm, "txt06部門From", "5", "txt06部門To")
+                  Enter(frm, "txt06部門To", "12", "txt07仕入From")
+                  Assert.Equal("", Panel(frm).mcntFPstrMsg)
                   Enter(frm, "txt08メーカーFrom", "5", "txt08メーカーTo")
                   Assert.Equal("", Ctl(Of Label)(frm, "lbl08メーカーNmFrom").Text)
                   Press(frm, 1)
@@ -31,15 +34,29 @@ Public Class SearchTests
                   Dim frm = OpenScreen()
                   Dim cbo = Ctl(Of ComboBox)(frm, "cbo07仕入_T")
                   Dim intWidth As Integer = cbo.Width
-                  Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-                  cbo.GetType().GetMethod("OnDropDown", flags).Invoke(cbo, {EventArgs.Empty})
+                  Dim intLeft As Integer = cbo.Left
+                  Dim commit = Sub() cbo.GetType().GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cbo, {EventArgs.Empty})
+                  '一覧から選ぶと、一覧を閉じる前に確定が来る
+                  cbo.DroppedDown = True
+                  Pump(100)
                   Assert.True(cbo.Width > intWidth)
                   cbo.SelectedIndex = 1
-                  cbo.GetType().GetMethod("OnSelectionChangeCommitted", flags).Invoke(cbo, {EventArgs.Empty})
+                  commit()
                   Pump(100)
                   Assert.Equal("200", Txt(frm, "txt07仕入To").Text)
                   Assert.Equal("関西物産", Ctl(Of Label)(frm, "lbl07仕入NmTo").Text)
                   Assert.Equal(intWidth, cbo.Width)
+                  cbo.DroppedDown = False
+                  '開始側の一覧を開いた後、閉じたままの変更（Windows では矢印キー）の確定は位置を変えない
+                  Dim cboFrom = Ctl(Of ComboBox)(frm, "cbo07仕入_F")
+                  cboFrom.DroppedDown = True
+                  Pump(100)
+                  cboFrom.DroppedDown = False
+                  Pump(100)
+                  cbo.SelectedIndex = 0
+                  commit()
+                  Pump(100)
+                  Assert.Equal({intLeft, intWidth}, {cbo.Left, cbo.Width})
                   Press(frm, 1)
               End Sub)
     End Sub
@@ -61,6 +78,18 @@ Public Class SearchTests
                   Assert.Equal({"100 東日本食品卸", "200 関西物産"}, lstRows)
                   Assert.Equal("200", Txt(frm, "txt07仕入From").Text)
                   Assert.Equal("関西物産", Ctl(Of Label)(frm, "lbl07仕入NmFrom").Text)
+
+                  '終了が開始より小さいまま検索を開いて取り消しても、範囲チェックはしない
+                  Txt(frm, "txt07仕入To").Text = "100"
+                  Txt(frm, "txt07仕入To").Focus()
+                  Pump(50)
+                  Dim strMsgOpen As String = Nothing
+                  Answer(Sub(f)
+                             strMsgOpen = Panel(frm).mcntFPstrMsg
+                             CType(f, Form).CancelButton.PerformClick()
+                         End Sub)
+                  KeyDown(frm, Keys.Home)
+                  Assert.Equal("", strMsgOpen)
 
                   Answer(Sub(f) CType(f, Form).CancelButton.PerformClick())
                   Dim lbl = Ctl(Of Label)(frm, "lbl08メーカー")

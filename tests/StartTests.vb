@@ -53,6 +53,16 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Start_StoreSettingZero_OffersTheWholeStoreRange()
+        WithIniChanged("初期設定.xml", Function(s) s.Replace("<Xml店舗>1</Xml店舗>", "<Xml店舗>0</Xml店舗>"),
+                       Sub()
+                           Dim frm = OpenScreen()
+                           Assert.Equal({"1", "99999"}, {Txt(frm, "txt03店舗From").Text, Txt(frm, "txt03店舗To").Text})
+                           Press(frm, 1)
+                       End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Start_DatabaseUnreachable_ShowsTheMessage()
         Dim lstMsg As New List(Of String)
         WithIniChanged("初期設定.xml", Function(s) s.Replace("Port=3306", "Port=1"),
