@@ -2360,6 +2360,70 @@ Partial Public Class mFrmSYOHN_H_Out
     Friend WithEvents rbn3_1 As System.Windows.Forms.RadioButton
     Friend WithEvents rbn2_1 As System.Windows.Forms.RadioButton
     Friend WithEvents rbn1_1 As System.Windows.Forms.RadioButton
+    ''' <summary>
+    ''' Text boxes are Private, so the entered limits can be read only inside this class, across all
+    ''' its partial files. Labels are Friend and can be reached from anywhere in the assembly.
+    ''' </summary>
+    Private WithEvents txt19振替区分From As NnsTextBox.NnsTextBox
+    Private WithEvents txt16棚番号From As NnsTextBox.NnsTextBox
+    Private WithEvents txt25伝票日付To As NnsTextBox.NnsTextBox
+    Private WithEvents txt24年月To As NnsTextBox.NnsTextBox
+    Private WithEvents txt22委託To As NnsTextBox.NnsTextBox
+    Private WithEvents txt18区分To As NnsTextBox.NnsTextBox
+    Private WithEvents txt15レジ番号To As NnsTextBox.NnsTextBox
+    Private WithEvents txt17端末番号To As NnsTextBox.NnsTextBox
+    Private WithEvents txt16棚番号To As NnsTextBox.NnsTextBox
+    Private WithEvents txt14酒級To As NnsTextBox.NnsTextBox
+    Private WithEvents txt13客層To As NnsTextBox.NnsTextBox
+    Private WithEvents txt12顧客To As NnsTextBox.NnsTextBox
+    Private WithEvents txt11担当To As NnsTextBox.NnsTextBox
+    Private WithEvents txt19振替区分To As NnsTextBox.NnsTextBox
+    Private WithEvents txt21特売From As NnsTextBox.NnsTextBox
+    Private WithEvents txt21特売To As NnsTextBox.NnsTextBox
+    Private WithEvents txt23移動先店舗From As NnsTextBox.NnsTextBox
+    Private WithEvents txt23移動先店舗To As NnsTextBox.NnsTextBox
+    Private WithEvents txt20伝票番号To As NnsTextBox.NnsTextBox
+    Private WithEvents txt20伝票番号From As NnsTextBox.NnsTextBox
+    Private WithEvents txt27発注日付From As NnsTextBox.NnsTextBox
+    Private WithEvents txt27発注日付To As NnsTextBox.NnsTextBox
+    Private WithEvents txt11担当From As NnsTextBox.NnsTextBox
+    Private WithEvents txt12顧客From As NnsTextBox.NnsTextBox
+    Private WithEvents txt13客層From As NnsTextBox.NnsTextBox
+    Private WithEvents txt14酒級From As NnsTextBox.NnsTextBox
+    Private WithEvents txt25伝票日付From As NnsTextBox.NnsTextBox
+    Private WithEvents txt17端末番号From As NnsTextBox.NnsTextBox
+    Private WithEvents txt15レジ番号From As NnsTextBox.NnsTextBox
+    Private WithEvents txt18区分From As NnsTextBox.NnsTextBox
+    Private WithEvents txt24年月From As NnsTextBox.NnsTextBox
+    Private WithEvents txt26入荷日付From As NnsTextBox.NnsTextBox
+    Private WithEvents txt10商品From As NnsTextBox.NnsTextBox
+    Private WithEvents txt10商品To As NnsTextBox.NnsTextBox
+    Private WithEvents txt07仕入From As NnsTextBox.NnsTextBox
+    Private WithEvents txt07仕入To As NnsTextBox.NnsTextBox
+    Private WithEvents txt30ダミー3From As NnsTextBox.NnsTextBox
+    Private WithEvents txt29ダミー2From As NnsTextBox.NnsTextBox
+    Private WithEvents txt28ダミー1From As NnsTextBox.NnsTextBox
+    Private WithEvents txt30ダミー3To As NnsTextBox.NnsTextBox
+    Private WithEvents txt29ダミー2To As NnsTextBox.NnsTextBox
+    Private WithEvents txt28ダミー1To As NnsTextBox.NnsTextBox
+    Private WithEvents txt22委託From As NnsTextBox.NnsTextBox
+    Private WithEvents txt26入荷日付To As NnsTextBox.NnsTextBox
+    Private WithEvents txt01日付From As NnsTextBox.NnsTextBox
+    Private WithEvents txt01日付To As NnsTextBox.NnsTextBox
+    Private WithEvents txt02時間From As NnsTextBox.NnsTextBox
+    Private WithEvents txt02時間To As NnsTextBox.NnsTextBox
+    Private WithEvents txt03店舗From As NnsTextBox.NnsTextBox
+    Private WithEvents txt08メーカーFrom As NnsTextBox.NnsTextBox
+    Private WithEvents txt06部門To As NnsTextBox.NnsTextBox
+    Private WithEvents txt06部門From As NnsTextBox.NnsTextBox
+    Private WithEvents txt03店舗To As NnsTextBox.NnsTextBox
+    Private WithEvents txt09クラスTo As NnsTextBox.NnsTextBox
+    Private WithEvents txt09クラスFrom As NnsTextBox.NnsTextBox
+    Private WithEvents txt08メーカーTo As NnsTextBox.NnsTextBox
+    Private WithEvents txt04大分類From As NnsTextBox.NnsTextBox
+    Private WithEvents txt05分類To As NnsTextBox.NnsTextBox
+    Private WithEvents txt05分類From As NnsTextBox.NnsTextBox
+    Private WithEvents txt04大分類To As NnsTextBox.NnsTextBox
 
     Public mintInMode As Integer    '0:親画面   1:サブ画面
     Public mintInKaisya As Integer
