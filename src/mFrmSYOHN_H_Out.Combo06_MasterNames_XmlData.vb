@@ -1,11 +1,3 @@
-Option Explicit On
-Imports System.Data.SqlClient
-Imports GrapeCity.ActiveReports.Export.Pdf.Section
-Imports GrapeCity.ActiveReports.Document.Section
-Imports GrapeCity.ActiveReports
-Imports Oracle.DataAccess.Client
-
-
 Partial Public Class mFrmSYOHN_H_Out
     Inherits System.Windows.Forms.Form
 

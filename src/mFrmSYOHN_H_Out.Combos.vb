@@ -1,8 +1,3 @@
-Option Strict Off
-Option Explicit On
-
-Imports FrmSYOHN_H_Out.ModSYOHN_H_Out_Main
-
 Partial Public Class mFrmSYOHN_H_Out
     Inherits System.Windows.Forms.Form
 

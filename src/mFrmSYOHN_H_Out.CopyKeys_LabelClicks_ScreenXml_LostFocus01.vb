@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Xml.Serialization
-Imports GrapeCity.ActiveReports.Export.Pdf.Section
-
 Partial Public Class mFrmSYOHN_H_Out
 	Inherits System.Windows.Forms.Form
 

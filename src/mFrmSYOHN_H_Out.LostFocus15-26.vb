@@ -1,5 +1,3 @@
-Imports FrmSYOHN_H_Out.ModSYOHN_H_Out_Main
-
 Partial Public Class mFrmSYOHN_H_Out
     Inherits System.Windows.Forms.Form
 

@@ -1,9 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports GrapeCity.ActiveReports
-Imports GrapeCity.ActiveReports.Export.Pdf
-Imports GrapeCity.ActiveReports.Viewer.Win
-Imports Oracle.DataAccess.Client
-
 Partial Public Class mFrmSYOHN_H_Out
     Inherits Form
 

@@ -1,4 +1,3 @@
-Imports GrapeCity.ActiveReports.Export.Pdf.Section
 Partial Public Class mFrmSYOHN_H_Out
     Inherits System.Windows.Forms.Form
 #Region "SQL作成"
