@@ -41,7 +41,7 @@ Partial Class FrmSYOHN_H_Out_設定
         Me.Controls.Add(Me.CntFP)
         Me.Enabled = False
         Me.KeyPreview = True
-        Me.Name = "FrmMT0707_設定"
+        Me.Name = "FrmSYOHN_H_Out_設定"
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "FrmMT1225_設定"

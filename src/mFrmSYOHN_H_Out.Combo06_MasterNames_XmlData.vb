@@ -34,7 +34,7 @@ Partial Public Class mFrmSYOHN_H_Out
             Me.intSaveBumonSize = .Width
             .SetBounds(Me.txt06部門From.Left, .Top, _
                 (Me.intSaveBumonLeft - Me.txt06部門From.Left) + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
     ''' <summary>
@@ -79,7 +79,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ' Same widening as the From side, measured from the To text box.
             .SetBounds(Me.txt06部門To.Left, .Top, _
                 (Me.intSaveBumonLeft - Me.txt06部門To.Left) + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
     Private Sub cbo06部門_T_DropDownClosed(sender As Object, e As EventArgs) Handles cbo06部門_T.DropDownClosed

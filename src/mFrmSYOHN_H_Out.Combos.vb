@@ -64,8 +64,8 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveSiireLeft = .Left
             intSaveSiireSize = .Width
             .SetBounds(Me.txt07仕入From.Left, .Top, intSaveSiireLeft - Me.txt07仕入From.Left + .Width, .Height)
-            ' Shows up to C_商品 rows before the list scrolls.
-            .MaxDropDownItems = C_商品
+            ' Shows up to 10 rows before the list scrolls.
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveSiireLeft = .Left
             intSaveSiireSize = .Width
             .SetBounds(Me.txt07仕入To.Left, .Top, intSaveSiireLeft - Me.txt07仕入To.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveBunriSize = .Width
             ' .Size.Width is the same value as .Width.
             .SetBounds(Me.txt05分類From.Left, .Top, intSaveBunriLeft - Me.txt05分類From.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -217,7 +217,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveBunriLeft = .Left
             intSaveBunriSize = .Width
             .SetBounds(Me.txt05分類To.Left, .Top, intSaveBunriLeft - Me.txt05分類To.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -279,7 +279,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveDbnriLeft = .Left
             intsaveDbnriSize = .Width
             .SetBounds(Me.txt04大分類From.Left, .Top, intSaveDbnriLeft - Me.txt04大分類From.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -319,7 +319,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveDbnriLeft = .Left
             intsaveDbnriSize = .Width
             Me.cbo04大分類_T.SetBounds(Me.txt04大分類To.Left, .Top, intSaveDbnriLeft - Me.txt04大分類To.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -380,7 +380,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ' Same widening as the supplier list: the left edge moves to the code box and the
             ' right edge stays where it was.
             .SetBounds(Me.txt03店舗From.Left, .Top, intSaveTenpoLeft - Me.txt03店舗From.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub
@@ -420,7 +420,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveTenpoLeft = .Left
             intSaveTenpoSize = .Width
             Me.cbo03店舗_T.SetBounds(Me.txt03店舗To.Left, .Top, intSaveTenpoLeft - Me.txt03店舗To.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
 
     End Sub

@@ -276,7 +276,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
 	End Sub
 
-	Private Sub txt6部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
+	Private Sub lbl6部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
 		intTag = 6
 		Me.ActiveControl = txt06部門To : Call subHome_Key_Down(intTag)
 
@@ -434,7 +434,7 @@ Partial Public Class mFrmSYOHN_H_Out
 	''' splits into a single element. Otherwise the call below overwrites it from element 8.
 	''' </summary>
 	Private Sub subXml_to_項目Data()
-		gudt項目Data(0).mintHome = C_酒級   'Home,End,PageUp,PageDown 用
+		gudt項目Data(0).mintHome = 14   'Home,End,PageUp,PageDown 用
 
 		Dim strDataArray() As String
 		strDataArray = Split(mXml画面定義.Xmlタイトル, ",")

@@ -36,14 +36,14 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subHome_Key_Down(ByVal intTag As Integer)
 
-        Dim strKEY As Integer = gudt項目Data(intTag).mintHome
+        Dim intMaster As Integer = gudt項目Data(intTag).mintHome
 
         mstrCd = ""
         mstrNm = ""
         mintHomeFlag = 0
 
         With gFrmMs_Get
-            Select Case strKEY
+            Select Case intMaster
                 Case 4
                     ' Keys 4 and 10 narrow the lookup by store only when item 3 is in use. With a
                     ' To box in use, the store range is passed only if the compared From and To
@@ -85,7 +85,7 @@ Partial Public Class mFrmSYOHN_H_Out
             .mstrInCond2_Name = ""                         '項目のコメント
             .mlngInCond2_From = 0                          '項目の初期値From
             .mlngInCond2_To = 0                            '項目の初期値To
-            .mintInMaster = strKEY                         'データは
+            .mintInMaster = intMaster                         'データは
             .mintInKaisya = gintIni会社                     '会社コード
 
             ' This is set True before every lookup, whether or not it is cancelled. subTANTO_Get
@@ -342,14 +342,14 @@ Partial Public Class mFrmSYOHN_H_Out
         CntFP.mcntFPintPbar(1) = 0
         intCo = 0
         fncCSV_Write_Item = True
-        For Each gDBTableRow As DataRow In gDBTable.Rows
+        For Each drwRow As DataRow In gDBTable.Rows
             intCo += 1             'レコードカウント
             gcntFP.mcntFPintPbar(1) = intCo         'パーセント設定
             gcntFP.cntsubFP_Disp(6) 'パーセント表示
 
             strOutBuf = ""
             For intCol As Integer = 0 To intColCo - 1
-                strOutBuf = strOutBuf & gDBTableRow.Item(intCol).ToString & ","
+                strOutBuf = strOutBuf & drwRow.Item(intCol).ToString & ","
             Next
 
             '項目書出し処理
@@ -596,7 +596,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 mstrSQL_Where = mstrSQL_Where & " ( SELECT  NVL(Y.TENPO, 0) AS YTENPO , NVL(Y.CD ,0 ) AS YCD " & vbCrLf
                 mstrSQL_Where = mstrSQL_Where & "     FROM SYOHN Y  WHERE Y.KAISYA = " & gintIni会社 & vbCrLf
                 mstrSQL_Where = mstrSQL_Where & "      AND Y.DELDATE = 0 " & vbCrLf
-                SubSyohn_Where_Add(mstrSQL_Where)
+                SubSyohn_Where_Add()
                 mstrSQL_Where = mstrSQL_Where & "      ) Z" & vbCrLf
                 mstrSQL_Where = mstrSQL_Where & "  WHERE S.KAISYA = " & gintIni会社 & vbCrLf
                 mstrSQL_Where = mstrSQL_Where & "     AND S.TENPO = Z.YTENPO " & vbCrLf

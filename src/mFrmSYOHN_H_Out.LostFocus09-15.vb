@@ -87,7 +87,7 @@ Partial Public Class mFrmSYOHN_H_Out
     '-----------------------------------------------------------------
     Private Sub txt10商品From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt10商品From.LostFocus
         Dim blnSearch As Boolean
-        Dim com As Integer
+        Dim intTenpo As Integer
         Dim cd As Long
 
         '初期化
@@ -112,7 +112,7 @@ Partial Public Class mFrmSYOHN_H_Out
                     If txt03店舗From.Text = txt03店舗To.Text Then
                         ' This is reached only when the store range is a single store. Otherwise
                         ' no lookup runs and the product name label keeps its previous text.
-                        com = CInt(Mid(txt03店舗From.Text, 1, 5))
+                        intTenpo = CInt(Mid(txt03店舗From.Text, 1, 5))
                         ' At most 13 characters are taken, which always fits in a Long. CLng
                         ' throws if those characters are not numeric.
                         cd = CLng(Mid(txt10商品From.Text, 1, 13))
@@ -122,7 +122,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         ReDim gobjSetmf.mudtSETMF(0)
                         With gobjSetmf.mudtSETMF(0)
                             .mintKAISYA = gintIni会社
-                            .mintTENPO = com
+                            .mintTENPO = intTenpo
                             .mlngCD = cd
                         End With
 
@@ -141,13 +141,13 @@ Partial Public Class mFrmSYOHN_H_Out
                     ' The From end is looked up in the From store. The To handler uses the To
                     ' store, so with a store range the two ends may be checked against different
                     ' stores.
-                    com = CInt(Mid(txt03店舗From.Text, 1, 5))
+                    intTenpo = CInt(Mid(txt03店舗From.Text, 1, 5))
                     cd = CLng(Mid(txt10商品From.Text, 1, 13))
 
                     ReDim gobjSetmf.mudtSETMF(0)
                     With gobjSetmf.mudtSETMF(0)
                         .mintKAISYA = gintIni会社
-                        .mintTENPO = com
+                        .mintTENPO = intTenpo
                         .mlngCD = cd
                     End With
 
@@ -171,7 +171,7 @@ Partial Public Class mFrmSYOHN_H_Out
     '-----------------------------------------------------------------
     Private Sub txt10商品To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt10商品To.LostFocus
         Dim blnSearch As Boolean
-        Dim com As Integer
+        Dim intTenpo As Integer
         Dim cd As Long
 
         '初期化
@@ -195,13 +195,13 @@ Partial Public Class mFrmSYOHN_H_Out
                     If txt03店舗From.Text = txt03店舗To.Text Then
                         ' The store From and To are equal on this path, so reading the To store
                         ' gives the same store as the From handler.
-                        com = CInt(Mid(txt03店舗To.Text, 1, 5))
+                        intTenpo = CInt(Mid(txt03店舗To.Text, 1, 5))
                         cd = CLng(Mid(txt10商品To.Text, 1, 13))
 
                         ReDim gobjSetmf.mudtSETMF(0)
                         With gobjSetmf.mudtSETMF(0)
                             .mintKAISYA = gintIni会社
-                            .mintTENPO = com
+                            .mintTENPO = intTenpo
                             .mlngCD = cd
                         End With
 
@@ -217,13 +217,13 @@ Partial Public Class mFrmSYOHN_H_Out
                         End If
                     End If
                 Else
-                    com = CInt(Mid(txt03店舗To.Text, 1, 5))
+                    intTenpo = CInt(Mid(txt03店舗To.Text, 1, 5))
                     cd = CLng(Mid(txt10商品To.Text, 1, 13))
 
                     ReDim gobjSetmf.mudtSETMF(0)
                     With gobjSetmf.mudtSETMF(0)
                         .mintKAISYA = gintIni会社
-                        .mintTENPO = com
+                        .mintTENPO = intTenpo
                         .mlngCD = cd
                     End With
 
@@ -266,8 +266,8 @@ Partial Public Class mFrmSYOHN_H_Out
     '担当のFROMＣＤの処理
     '-----------------------------------------------------------------
     Private Sub txt11担当From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当From.LostFocus
-        Dim intCLS As Integer
-        Dim drwCST As DataRow
+        Dim intTanto As Integer
+        Dim drwTanto As DataRow
         Dim objKey(0) As Object
         '初期化
         mblnERR_On = False 'エラー発生無し！とする
@@ -287,16 +287,16 @@ Partial Public Class mFrmSYOHN_H_Out
                 mblnERR_On = True
             Else
                 ' The staff key is the first 5 characters. CInt throws on non-numeric text.
-                intCLS = CInt(Mid(txt11担当From.Text, 1, 5))
-                objKey(0) = intCLS
-                drwCST = gdtbTanto.Rows.Find(objKey)
-                If drwCST Is Nothing Then
+                intTanto = CInt(Mid(txt11担当From.Text, 1, 5))
+                objKey(0) = intTanto
+                drwTanto = gdtbTanto.Rows.Find(objKey)
+                If drwTanto Is Nothing Then
                     lbl11担当NmFrom.Text = ""
                     If txt11担当From.Text = "0" Then
                         lbl11担当NmFrom.Text = ""
                     End If
                 Else
-                    lbl11担当NmFrom.Text = drwCST.Item("NM").ToString
+                    lbl11担当NmFrom.Text = drwTanto.Item("NM").ToString
                 End If
             End If
         End If
@@ -304,8 +304,8 @@ Partial Public Class mFrmSYOHN_H_Out
     End Sub
 
     Private Sub txt11担当To_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当To.LostFocus
-        Dim intCLS As Integer
-        Dim drwCST As DataRow
+        Dim intTanto As Integer
+        Dim drwTanto As DataRow
         Dim objKey(0) As Object
 
         '初期化
@@ -326,16 +326,16 @@ Partial Public Class mFrmSYOHN_H_Out
                 txt11担当To.Focus()
                 mblnERR_On = True
             Else
-                intCLS = CInt(Mid(txt11担当To.Text, 1, 5))
-                objKey(0) = intCLS
-                drwCST = gdtbTanto.Rows.Find(objKey)
-                If drwCST Is Nothing Then
+                intTanto = CInt(Mid(txt11担当To.Text, 1, 5))
+                objKey(0) = intTanto
+                drwTanto = gdtbTanto.Rows.Find(objKey)
+                If drwTanto Is Nothing Then
                     lbl11担当NmTo.Text = ""
                     If txt11担当To.Text = "99999" Then
                         lbl11担当NmTo.Text = ""
                     End If
                 Else
-                    lbl11担当NmTo.Text = drwCST.Item("NM").ToString
+                    lbl11担当NmTo.Text = drwTanto.Item("NM").ToString
                 End If
             End If
         End If
@@ -594,8 +594,8 @@ Partial Public Class mFrmSYOHN_H_Out
     '-----------------------------------------------------------------
     Private Sub txt15レジ番号From_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt15レジ番号From.LostFocus
         Dim drwREG As DataRow
-        Dim intCom As Integer       'キーワード用
-        Dim txt15レジ番号 As Integer
+        Dim intTenpo As Integer       'キーワード用
+        Dim intRegi As Integer
         Dim objKey(1) As Object 'キーワード用
 
 
@@ -622,13 +622,13 @@ Partial Public Class mFrmSYOHN_H_Out
                     '店舗の範囲指定が無い場合
                     If txt03店舗From.Text = txt03店舗To.Text Then
 
-                        intCom = CInt(Mid(txt03店舗From.Text, 1, 5))
+                        intTenpo = CInt(Mid(txt03店舗From.Text, 1, 5))
                         ' Only the first 4 characters form the register number; the store part of
                         ' the key is the first 5 characters of the store From field.
-                        txt15レジ番号 = CInt(Mid(txt15レジ番号From.Text, 1, 4))
+                        intRegi = CInt(Mid(txt15レジ番号From.Text, 1, 4))
 
-                        objKey(0) = intCom
-                        objKey(1) = txt15レジ番号
+                        objKey(0) = intTenpo
+                        objKey(1) = intRegi
                         ' The key order must match the primary key of gdtbRegmf: store first, then
                         ' register number. Find returns Nothing when no row matches.
                         drwREG = gdtbRegmf.Rows.Find(objKey)
@@ -648,11 +648,11 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl15レジ番号NmFrom.Text = ""
                     End If
                 Else
-                    intCom = CInt(Mid(txt03店舗From.Text, 1, 5))
-                    txt15レジ番号 = CInt(Mid(txt15レジ番号From.Text, 1, 4))
+                    intTenpo = CInt(Mid(txt03店舗From.Text, 1, 5))
+                    intRegi = CInt(Mid(txt15レジ番号From.Text, 1, 4))
 
-                    objKey(0) = intCom
-                    objKey(1) = txt15レジ番号
+                    objKey(0) = intTenpo
+                    objKey(1) = intRegi
                     drwREG = gdtbRegmf.Rows.Find(objKey)
 
                     If drwREG Is Nothing Then

@@ -670,9 +670,9 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Sub txt23移動先店舗From_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txt23移動先店舗From.LostFocus
         ' Fills an empty field or shows the destination store name. Unlike the To handler, it does
         ' not compare From with To.
-        Dim Skip_Cd As Integer
+        Dim Tenpo_Cd As Integer
         Dim MF_TenpoKey(0) As Object
-        Dim SKIP_WDm As Data.DataRow
+        Dim wdRow As Data.DataRow
 
         mblnERR_On = False                              'エラーオンフラグセット
         mconCONTROL = Me.ActiveControl                  'ロストフォーカス時のコントロールをグローバル変数にセット
@@ -700,11 +700,11 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' Only the first five characters form the key, e.g. "00123" gives 123. CInt raises
                 ' an exception on non-numeric text. Rows.Find needs the store table's primary key
                 ' to be this single column.
-                Skip_Cd = CInt(Mid$(Me.txt23移動先店舗From.Text, 1, 5))
-                MF_TenpoKey(0) = Skip_Cd
-                SKIP_WDm = gdtbTenpo.Rows.Find(MF_TenpoKey)
+                Tenpo_Cd = CInt(Mid$(Me.txt23移動先店舗From.Text, 1, 5))
+                MF_TenpoKey(0) = Tenpo_Cd
+                wdRow = gdtbTenpo.Rows.Find(MF_TenpoKey)
                 ' An unknown code, including "0", leaves the label blank.
-                If SKIP_WDm Is Nothing Then
+                If wdRow Is Nothing Then
                     Me.lbl23移動先店舗NmFrom.Text = ""
                     'マスター存在チェック
                     If Me.txt23移動先店舗From.Text = "0" Then
@@ -712,7 +712,7 @@ Partial Public Class mFrmSYOHN_H_Out
                     End If
 
                 Else
-                    Me.lbl23移動先店舗NmFrom.Text = SKIP_WDm.Item("NM").ToString
+                    Me.lbl23移動先店舗NmFrom.Text = wdRow.Item("NM").ToString
                 End If
             End If
 
@@ -728,9 +728,9 @@ Partial Public Class mFrmSYOHN_H_Out
     '　戻値：
     '---------------------------------------------------------------------------
     Private Sub txt23移動先店舗To_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles txt23移動先店舗To.LostFocus
-        Dim Skip_Cd As Integer
+        Dim Tenpo_Cd As Integer
         Dim MF_TenpoKey(0) As Object
-        Dim SKIP_WDm As Data.DataRow
+        Dim wdRow As Data.DataRow
 
 
         mblnERR_On = False                              'エラーオンフラグセット
@@ -753,11 +753,11 @@ Partial Public Class mFrmSYOHN_H_Out
                 Me.txt23移動先店舗To.Focus()
                 mblnERR_On = True
             Else
-                Skip_Cd = CInt(Mid$(Me.txt23移動先店舗To.Text, 1, 5))
-                MF_TenpoKey(0) = Skip_Cd
-                SKIP_WDm = gdtbTenpo.Rows.Find(MF_TenpoKey)
+                Tenpo_Cd = CInt(Mid$(Me.txt23移動先店舗To.Text, 1, 5))
+                MF_TenpoKey(0) = Tenpo_Cd
+                wdRow = gdtbTenpo.Rows.Find(MF_TenpoKey)
                 ' An unknown code, including "99999", leaves the label blank.
-                If SKIP_WDm Is Nothing Then
+                If wdRow Is Nothing Then
                     Me.lbl23移動先店舗NmTo.Text = ""
                     'マスター存在チェック
                     If Me.txt23移動先店舗To.Text = "99999" Then
@@ -765,7 +765,7 @@ Partial Public Class mFrmSYOHN_H_Out
                     End If
 
                 Else
-                    Me.lbl23移動先店舗NmTo.Text = SKIP_WDm.Item("NM").ToString
+                    Me.lbl23移動先店舗NmTo.Text = wdRow.Item("NM").ToString
                 End If
             End If
 

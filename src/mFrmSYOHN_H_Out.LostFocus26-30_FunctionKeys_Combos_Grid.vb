@@ -347,7 +347,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' PDFファイル出力
     ''' </summary>
     ''' <returns>0:OK 0以外:キャンセル等</returns>
-    Private Function subPDFFile_Out() As Integer
+    Private Function fncPDFFile_Out() As Integer
 
         'ファイル書き込みオブジェクト
         With gobjCommDB
@@ -371,13 +371,13 @@ Partial Public Class mFrmSYOHN_H_Out
             ' Status 0 is the only value that lets the caller go on to render the PDF; 1, 2 and
             ' any other value each show their own message.
             If intRet = 0 Then
-                If .FncGET_MSG(C_ダミー2, C_ダミー2) = True Then
+                If .FncGET_MSG(29, 29) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
 
                 CntFP.cntsubFP_Disp(e_FNC.MASTER)
             ElseIf intRet = 1 Then
-                If .FncGET_MSG(C_特売, C_特売) = True Then
+                If .FncGET_MSG(21, 21) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
 
@@ -385,14 +385,14 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 CntFP.cntsubFP_Disp(e_FNC.MASTER)
             ElseIf intRet = 2 Then
-                If .FncGET_MSG(C_移動先店舗, C_移動先店舗) = True Then
+                If .FncGET_MSG(23, 23) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
 
                 'マスター用ファンクションキーの表示
                 CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Else
-                If .FncGET_MSG(C_伝票番号, C_伝票番号) = True Then
+                If .FncGET_MSG(20, 20) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
 
@@ -457,7 +457,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '８．ＰＤＦ書出し
             Case 7
-                Dim intRet As Integer = subPDFFile_Out()
+                Dim intRet As Integer = fncPDFFile_Out()
 
                 If intRet = 0 Then
                     ' PDF output uses the raw type 3 and is reached only after a save target was
@@ -517,8 +517,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ' put: Left 200, Width 150 and a code box at Left 120 give Left 120, Width 230, right
             ' edge still 350.
             .SetBounds(Me.txt09クラスFrom.Left, .Top, intSaveClassLeft - Me.txt09クラスFrom.Left + .Size.Width, .Height)
-            ' C_商品 is used here as the number of visible list items.
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -559,7 +558,7 @@ Partial Public Class mFrmSYOHN_H_Out
             intSaveClassLeft = .Left
             intSaveClassSize = .Width
             .SetBounds(Me.txt09クラスTo.Left, .Top, intSaveClassLeft - Me.txt09クラスTo.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -589,11 +588,11 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' コンボボックスデータセット
     ''' </summary>
     Public Sub subコンボボックスデータ設定()
-        ' Only items whose flag is Increace get their From/To combos bound; the indexes 3 to 9
+        ' Only items whose flag is C_ON (in use) get their From/To combos bound; the indexes 3 to 9
         ' match items 03 to 09. Each To combo keeps its own position in a BindingContext of its own.
         With gudt項目Data(3)
 
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo03店舗_F.DataSource = gdtbTenpo
                 cbo03店舗_F.DisplayMember = "NM"
                 cbo03店舗_T.BindingContext = New BindingContext()
@@ -603,7 +602,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With gudt項目Data(4)
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo04大分類_F.DataSource = gdtbDbnri
                 cbo04大分類_F.DisplayMember = "NM"
                 cbo04大分類_T.BindingContext = New BindingContext()
@@ -613,7 +612,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With gudt項目Data(5)
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo05分類_F.DataSource = gdtbBunri
                 cbo05分類_F.DisplayMember = "NM"
                 cbo05分類_T.BindingContext = New BindingContext()
@@ -623,7 +622,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With gudt項目Data(6)
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo06部門_F.DataSource = gdtbBumon
                 cbo06部門_F.DisplayMember = "NM"
                 cbo06部門_T.BindingContext = New BindingContext()
@@ -634,7 +633,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         With gudt項目Data(7)
 
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo07仕入_F.DataSource = gdtbSiire
                 cbo07仕入_F.DisplayMember = "NM"
                 cbo07仕入_T.BindingContext = New BindingContext()
@@ -644,7 +643,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With gudt項目Data(8)
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo08メーカー_F.DataSource = gdtbMaker
                 cbo08メーカー_F.DisplayMember = "NM"
                 cbo08メーカー_T.BindingContext = New BindingContext()
@@ -654,7 +653,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
 
         With gudt項目Data(9)
-            If .mintFlag = e_IncDec.Increace Then
+            If .mintFlag = C_ON Then
                 cbo09クラス_F.DataSource = gdtbClass
                 cbo09クラス_F.DisplayMember = "NM"
                 cbo09クラス_T.BindingContext = New BindingContext()
@@ -674,7 +673,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim intCol As Integer           'カラム
         Dim lngHosei As Double          '幅補正
         Dim objTxtColumns As New DataGridViewTextBoxColumn
-        Dim lngWidthChange As Integer = 0
+        Dim intColPos As Integer = 0
 
         Dim objButtonColumn As New DataGridViewButtonColumn
 
@@ -696,7 +695,7 @@ Partial Public Class mFrmSYOHN_H_Out
             dgvBody.Columns.RemoveAt(intCol)
         Next
 
-        lngWidthChange = 0
+        intColPos = 0
         objTxtColumns = Nothing
 
         'レコードセットからレイアウトを作成する
@@ -803,11 +802,11 @@ Partial Public Class mFrmSYOHN_H_Out
                 End Select
 
                 If Not objTxtColumns Is Nothing Then
-                    dgvBody.Columns.Insert(lngWidthChange, objTxtColumns)
+                    dgvBody.Columns.Insert(intColPos, objTxtColumns)
                     ' Cleared after each insert so an index with no matching Case adds nothing
                     ' instead of inserting the previous column again.
                     objTxtColumns = Nothing
-                    lngWidthChange = lngWidthChange + 1
+                    intColPos = intColPos + 1
                 End If
             End If
 
@@ -843,7 +842,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ' Same widening as the class combo: the left edge moves to the code box and the right
             ' edge stays.
             .SetBounds(Me.txt08メーカーFrom.Left, .Top, intSaveMakerLeft - Me.txt08メーカーFrom.Left + .Size.Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 
@@ -883,7 +882,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ' Widens leftward to the To code box while keeping the right edge, using the same
             ' shared saved fields as the From combo.
             .SetBounds(Me.txt08メーカーTo.Left, .Top, intSaveMakerLeft - Me.txt08メーカーTo.Left + .Width, .Height)
-            .MaxDropDownItems = C_商品
+            .MaxDropDownItems = 10
         End With
     End Sub
 

@@ -111,15 +111,15 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 仕入先 ------------------------------------------------------------------------
-        If gudt項目Data(C_仕入先).mintFlag = 1 Then
-            If gudt項目Data(C_仕入先).mintToTxtFlag = 1 Then
-                gPara基本(C_仕入先).blnWhereFlag = True
-                gPara基本(C_仕入先).lngFrom = CLng(txt07仕入From.Text)
-                gPara基本(C_仕入先).lngTo = CLng(txt07仕入To.Text)
+        If gudt項目Data(C_仕入).mintFlag = 1 Then
+            If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
+                gPara基本(C_仕入).blnWhereFlag = True
+                gPara基本(C_仕入).lngFrom = CLng(txt07仕入From.Text)
+                gPara基本(C_仕入).lngTo = CLng(txt07仕入To.Text)
             Else
-                gPara基本(C_仕入先).blnWhereFlag = False
-                gPara基本(C_仕入先).lngFrom = CLng(txt07仕入From.Text)
-                gPara基本(C_仕入先).lngTo = CLng(txt07仕入From.Text)
+                gPara基本(C_仕入).blnWhereFlag = False
+                gPara基本(C_仕入).lngFrom = CLng(txt07仕入From.Text)
+                gPara基本(C_仕入).lngTo = CLng(txt07仕入From.Text)
             End If
         End If
 

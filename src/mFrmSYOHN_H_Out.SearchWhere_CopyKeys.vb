@@ -6,7 +6,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' the clause being extended must already hold a condition. A field adds nothing when its flag
     ''' in gudt項目Data is not 1.
     ''' </summary>
-    Private Sub SubSyohn_Where_Add(ByRef mstrsql As String)
+    Private Sub SubSyohn_Where_Add()
         '### 日付 01
         If gudt項目Data(1).mintFlag = 1 Then
             ' Slashes are removed so the dates compare as numbers, and a "yyyy/MM/dd" entry
@@ -202,7 +202,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt10商品From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt10商品From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(Mod定義.C_商品).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_商品).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt10商品From.Text = Nothing Then Exit Sub
                 If Me.txt10商品From.Text = "0" Then Exit Sub
@@ -238,7 +238,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt14酒級From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt14酒級From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(Mod定義.C_酒級).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_酒級).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt14酒級From.Text = Nothing Then Exit Sub
                 If Me.txt14酒級From.Text = "0" Then Exit Sub
@@ -247,7 +247,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt15レジ番号From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt15レジ番号From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(Mod定義.C_レジ番号).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_レジ番号).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt15レジ番号From.Text = Nothing Then Exit Sub
                 If Me.txt15レジ番号From.Text = "0" Then Exit Sub

@@ -54,13 +54,13 @@ Partial Public Class mFrmSYOHN_H_Out
         ' To boxes start at 31: txt01日付To is field 1 + 30.
         cntTextBox(31) = txt01日付To                                    'ADD 2013/04/25 ===============END
         cntTextBox(32) = Me.txt02時間To
-        cntTextBox(C_発注_T) = Me.txt03店舗To
-        cntTextBox(C_売上_T) = Me.txt04大分類To
+        cntTextBox(33) = Me.txt03店舗To
+        cntTextBox(34) = Me.txt04大分類To
         cntTextBox(35) = Me.txt05分類To
-        cntTextBox(C_仕入_T) = Me.txt06部門To
+        cntTextBox(36) = Me.txt06部門To
         cntTextBox(37) = Me.txt07仕入To
-        cntTextBox(C_移動_T) = Me.txt08メーカーTo
-        cntTextBox(C_棚卸_T) = Me.txt09クラスTo
+        cntTextBox(38) = Me.txt08メーカーTo
+        cntTextBox(39) = Me.txt09クラスTo
         cntTextBox(40) = Me.txt10商品To
         cntTextBox(41) = Me.txt11担当To
         cntTextBox(42) = Me.txt12顧客To
@@ -159,7 +159,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ' This saves the enabled state of keys 1 to 24 so subFkey_Function can restore it. Keys
         ' above 24 are not saved.
-        For lngCnt = 1 To C_年月
+        For lngCnt = 1 To 24
             Fkey(lngCnt) = Me.CntFP.mcntFPintF_FUNC(lngCnt)
         Next lngCnt
 
@@ -195,7 +195,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Dim lngCnt As Integer
 
         'FKEY初期化
-        For lngCnt = 1 To C_年月
+        For lngCnt = 1 To 24
             Me.CntFP.mcntFPintF_FUNC(lngCnt) = Fkey(lngCnt)
         Next lngCnt
 
@@ -297,7 +297,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
     End Sub
 
-    Private Sub FrmMT1210_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub FrmSYOHN_H_Out_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' ********************************************************************************
         '   機能          :Shiftキーを離した時の処理
         '

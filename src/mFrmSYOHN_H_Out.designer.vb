@@ -2509,12 +2509,6 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Const C_基本 As Integer = 0
     Private Const C_バラ As Integer = 1
 
-    Private Const C_仕入_T As Integer = 36
-    Private Const C_売上_T As Integer = 34
-    Private Const C_移動_T As Integer = 38
-    Private Const C_発注_T As Integer = 33
-    Private Const C_棚卸_T As Integer = 39
-
     Private intTag As Integer
     Private intSaveClassLeft As Integer
     Private intSaveClassSize As Integer
