@@ -235,87 +235,87 @@ Partial Public Class mFrmSYOHN_H_Out
 	''' holds for every label handler below.
 	''' </summary>
 	Private Sub lbl3店舗_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗.Click
-		intTag = 3
+		intTag = C_店舗
 		Me.ActiveControl = txt03店舗From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl3店舗から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗から.Click
-		intTag = 3
+		intTag = C_店舗
 		Me.ActiveControl = txt03店舗To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl4大分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類.Click
-		intTag = 4
+		intTag = C_大分類
 		Me.ActiveControl = txt04大分類From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl4大分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類から.Click
-		intTag = 4
+		intTag = C_大分類
 		Me.ActiveControl = txt04大分類To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl5分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類.Click
-		intTag = 5
+		intTag = C_分類
 		Me.ActiveControl = txt05分類From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl5分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類から.Click
-		intTag = 5
+		intTag = C_分類
 		Me.ActiveControl = txt05分類To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl6部門_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門.Click
-		intTag = 6
+		intTag = C_部門
 		Me.ActiveControl = txt06部門From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl6部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
-		intTag = 6
+		intTag = C_部門
 		Me.ActiveControl = txt06部門To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl7仕入_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入.Click
-		intTag = 7
+		intTag = C_仕入
 		Me.ActiveControl = txt07仕入From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl7仕入から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入から.Click
-		intTag = 7
+		intTag = C_仕入
 		Me.ActiveControl = txt07仕入To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl8メーカー_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカー.Click
-		intTag = 8
+		intTag = C_メーカー
 		Me.ActiveControl = txt08メーカーFrom : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 
 	Private Sub lbl8メーカーから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカーから.Click
-		intTag = 8
+		intTag = C_メーカー
 		Me.ActiveControl = txt08メーカーTo : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 
 	Private Sub lbl9クラス_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラス.Click
-		intTag = 9
+		intTag = C_クラス
 		Me.ActiveControl = txt09クラスFrom : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl9クラスから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラスから.Click
-		intTag = 9
+		intTag = C_クラス
 		Me.ActiveControl = txt09クラスTo : Call subHome_Key_Down(intTag)
 
 	End Sub
@@ -335,25 +335,25 @@ Partial Public Class mFrmSYOHN_H_Out
 	End Sub
 
 	Private Sub lbl11担当_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当.Click
-		intTag = 11
+		intTag = C_担当
 		Me.ActiveControl = txt11担当From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl11担当から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当から.Click
-		intTag = 11
+		intTag = C_担当
 		Me.ActiveControl = txt11担当To : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl12顧客_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客.Click
-		intTag = 12
+		intTag = C_顧客
 		Me.ActiveControl = txt12顧客From : Call subHome_Key_Down(intTag)
 
 	End Sub
 
 	Private Sub lbl12顧客から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客から.Click
-		intTag = 12
+		intTag = C_顧客
 		Me.ActiveControl = txt12顧客To : Call subHome_Key_Down(intTag)
 
 	End Sub
@@ -434,50 +434,50 @@ Partial Public Class mFrmSYOHN_H_Out
 	''' splits into a single element. Otherwise the call below overwrites it from element 8.
 	''' </summary>
 	Private Sub subXml_to_項目Data()
-		gudt項目Data(0).mintHome = 14   'Home,End,PageUp,PageDown 用
+		gudt項目Data(C_タイトル).mintHome = 14   'Home,End,PageUp,PageDown 用
 
 		Dim strDataArray() As String
 		strDataArray = Split(mXml画面定義.Xmlタイトル, ",")
-		Call sub各項目定義変換処理(strDataArray, 0)
+		Call sub各項目定義変換処理(strDataArray, C_タイトル)
 
 		strDataArray = Split(mXml画面定義.Xml日付, ",")
-		Call sub各項目定義変換処理(strDataArray, 1)
+		Call sub各項目定義変換処理(strDataArray, C_日付)
 
 		strDataArray = Split(mXml画面定義.Xml時間, ",")
-		Call sub各項目定義変換処理(strDataArray, 2)
+		Call sub各項目定義変換処理(strDataArray, C_時間)
 
 		strDataArray = Split(mXml画面定義.Xml店舗, ",")
-		Call sub各項目定義変換処理(strDataArray, 3)
+		Call sub各項目定義変換処理(strDataArray, C_店舗)
 
 		strDataArray = Split(mXml画面定義.Xml大分類, ",")
-		Call sub各項目定義変換処理(strDataArray, 4)
+		Call sub各項目定義変換処理(strDataArray, C_大分類)
 
 		strDataArray = Split(mXml画面定義.Xml分類, ",")
-		Call sub各項目定義変換処理(strDataArray, 5)
+		Call sub各項目定義変換処理(strDataArray, C_分類)
 
 		strDataArray = Split(mXml画面定義.Xml部門, ",")
-		Call sub各項目定義変換処理(strDataArray, 6)
+		Call sub各項目定義変換処理(strDataArray, C_部門)
 
 		strDataArray = Split(mXml画面定義.Xml仕入, ",")
-		Call sub各項目定義変換処理(strDataArray, 7)
+		Call sub各項目定義変換処理(strDataArray, C_仕入)
 
 		strDataArray = Split(mXml画面定義.Xmlメーカー, ",")
-		Call sub各項目定義変換処理(strDataArray, 8)
+		Call sub各項目定義変換処理(strDataArray, C_メーカー)
 
 		strDataArray = Split(mXml画面定義.Xmlクラス, ",")
-		Call sub各項目定義変換処理(strDataArray, 9)
+		Call sub各項目定義変換処理(strDataArray, C_クラス)
 
 		strDataArray = Split(mXml画面定義.Xml商品, ",")
 		Call sub各項目定義変換処理(strDataArray, C_商品)
 
 		strDataArray = Split(mXml画面定義.Xml担当, ",")
-		Call sub各項目定義変換処理(strDataArray, 11)
+		Call sub各項目定義変換処理(strDataArray, C_担当)
 
 		strDataArray = Split(mXml画面定義.Xml顧客, ",")
-		Call sub各項目定義変換処理(strDataArray, 12)
+		Call sub各項目定義変換処理(strDataArray, C_顧客)
 
 		strDataArray = Split(mXml画面定義.Xml客層, ",")
-		Call sub各項目定義変換処理(strDataArray, 13)
+		Call sub各項目定義変換処理(strDataArray, C_客層)
 
 		strDataArray = Split(mXml画面定義.Xml酒級, ",")
 		Call sub各項目定義変換処理(strDataArray, C_酒級)
@@ -486,10 +486,10 @@ Partial Public Class mFrmSYOHN_H_Out
 		Call sub各項目定義変換処理(strDataArray, C_レジ番号)
 
 		strDataArray = Split(mXml画面定義.Xml棚番号, ",")
-		Call sub各項目定義変換処理(strDataArray, 16)
+		Call sub各項目定義変換処理(strDataArray, C_棚番号)
 
 		strDataArray = Split(mXml画面定義.Xml端末番号, ",")
-		Call sub各項目定義変換処理(strDataArray, 17)
+		Call sub各項目定義変換処理(strDataArray, C_端末番号)
 
 		strDataArray = Split(mXml画面定義.Xml区分, ",")
 		Call sub各項目定義変換処理(strDataArray, C_区分)
@@ -505,7 +505,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
 		strDataArray = Split(mXml画面定義.Xml委託, ",")
 		' This literal 22 must match CONTROL_INDEX in txt22委託From_KeyDown.
-		Call sub各項目定義変換処理(strDataArray, 22)
+		Call sub各項目定義変換処理(strDataArray, C_委託)
 
 		strDataArray = Split(mXml画面定義.Xml移動先店舗, ",")
 		Call sub各項目定義変換処理(strDataArray, C_移動先店舗)
@@ -537,10 +537,10 @@ Partial Public Class mFrmSYOHN_H_Out
 
 		Dim strDataArray2() As String
 		strDataArray2 = Split(mXml画面定義.Xmlラジオボタン1, ",")
-		Call subラジオボタン定義変換処理(strDataArray2, 1)
+		Call subラジオボタン定義変換処理(strDataArray2, C_ラジオボタン1)
 
 		strDataArray2 = Split(mXml画面定義.Xmlラジオボタン2, ",")
-		Call subラジオボタン定義変換処理(strDataArray2, 2)
+		Call subラジオボタン定義変換処理(strDataArray2, C_ラジオボタン2)
 
 	End Sub
 
@@ -675,17 +675,17 @@ Partial Public Class mFrmSYOHN_H_Out
 				' Focus returns to the To box, so the user cannot leave it while the range is
 				' reversed.
 				With gobjCommDB
-					If .FncGET_MSG(16, 16) = True Then
+					If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
 						CntFP.mcntFPstrMsg = .mstrMsg_1
 					End If
-					Call CntFP.cntsubFP_Disp(5)
+					Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
 					txt01日付To.Focus()
 					mblnERR_On = True
 				End With
 			Else
 				' A valid range clears any message left by an earlier failed check.
 				CntFP.mcntFPstrMsg = ""
-				Call CntFP.cntsubFP_Disp(5)
+				Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
 			End If
 		End If

@@ -13,7 +13,7 @@ Partial Public Class mFrmSYOHN_H_Out
         ' Element 0 is not a field row; it only supplies the header title, which is why the field
         ' loop below starts at 1. RTrim removes trailing blanks only, so leading blanks in the
         ' stored memo still show.
-        gHeaderTitle = RTrim(gudt項目Data(0).mstrMemo1)
+        gHeaderTitle = RTrim(gudt項目Data(C_タイトル).mstrMemo1)
         ' intStartLine tracks the smallest Top seen and intEndLine the largest bottom edge. The
         ' minimum starts at 780 so that any control placed higher replaces it. If no field or
         ' group is enabled, it stays 780 and still feeds the panel height at the end.
@@ -60,7 +60,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl01日付NmTo.Top = .mintPosY
                         ' The note sits 22 pixels below the row, so a row that uses a note needs
                         ' that much free space before the next configured row.
-                        lbl01日付Note.Top = .mintPosY + 22
+                        lbl01日付Note.Top = .mintPosY + C_Top_Note
                         ' mTxtBox goes to the field whose index is 1. A field with index 3 takes
                         ' it only when gintIni店舗 is neither 0 nor 99999; the store field does the
                         ' reverse and claims it at index 1 only when gintIni店舗 is 0 or 99999.
@@ -137,10 +137,10 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt01日付To.MaxLength = .mintNnsMaxByte
                         ' From and To carry the same Tag, so the Tag tells which field a box
                         ' belongs to but not which side.
-                        txt01日付From.Tag = 1
+                        txt01日付From.Tag = C_日付
                         ' No configured default (mlngInitFrom or mlngInitTo) is written for this
                         ' field, so both date boxes keep the text they already hold.
-                        txt01日付To.Tag = 1
+                        txt01日付To.Tag = C_日付
 
 
                         ' Only the From box is measured. The note label 22 pixels lower is not
@@ -174,7 +174,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt02時間To.Top = .mintPosY
                         lbl02時間NmTo.Top = .mintPosY
                         ' The note again sits 22 pixels under the row.
-                        lbl02時間Note.Top = .mintPosY + 22
+                        lbl02時間Note.Top = .mintPosY + C_Top_Note
                         ' Same index rule as the date row. The operands of the Or are swapped, but
                         ' the same two values are tested.
                         If .mintIndex = 1 Then
@@ -232,8 +232,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt02時間To.MaxLength = .mintNnsMaxByte
                         ' Both time boxes carry Tag 2. No configured default text is written for
                         ' this field.
-                        txt02時間From.Tag = 2
-                        txt02時間To.Tag = 2
+                        txt02時間From.Tag = C_時間
+                        txt02時間To.Tag = C_時間
 
 
                         ' The time row counts toward the header extent through its From box only.
@@ -269,7 +269,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo03店舗_T.Top = .mintPosY
                         txt03店舗To.Top = .mintPosY
                         lbl03店舗NmTo.Top = .mintPosY
-                        lbl03店舗Note.Top = .mintPosY + 22
+                        lbl03店舗Note.Top = .mintPosY + C_Top_Note
                         ' Unlike every other field, the store field claims mTxtBox at index 1 only
                         ' when gintIni店舗 is 0 or 99999. For any other value, a field configured at
                         ' index 3 takes it instead, and the store field is not chosen even at
@@ -366,8 +366,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo03店舗_T.MaxLength = .mintNnsMaxByte
 
                         ' Both store boxes carry Tag 3.
-                        txt03店舗From.Tag = 3
-                        txt03店舗To.Tag = 3
+                        txt03店舗From.Tag = C_店舗
+                        txt03店舗To.Tag = C_店舗
 
 
                         ' The store row counts toward the header extent through its From box.
@@ -403,7 +403,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo04大分類_T.Top = .mintPosY
                         lbl04大分類NmTo.Top = .mintPosY
                         ' The note sits 22 pixels below the row.
-                        lbl04大分類Note.Top = .mintPosY + 22
+                        lbl04大分類Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule: index 1 always takes mTxtBox, and index 3 takes it
                         ' only when gintIni店舗 is neither 0 nor 99999.
@@ -487,8 +487,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo04大分類_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 4.
-                        txt04大分類From.Tag = 4
-                        txt04大分類To.Tag = 4
+                        txt04大分類From.Tag = C_大分類
+                        txt04大分類To.Tag = C_大分類
 
 
                         ' The From box is measured even when the note hid it, so a row with a note
@@ -525,7 +525,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt05分類To.Top = .mintPosY
                         cbo05分類_T.Top = .mintPosY
                         lbl05分類NmTo.Top = .mintPosY
-                        lbl05分類Note.Top = .mintPosY + 22
+                        lbl05分類Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -601,8 +601,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo05分類_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 5.
-                        txt05分類From.Tag = 5
-                        txt05分類To.Tag = 5
+                        txt05分類From.Tag = C_分類
+                        txt05分類To.Tag = C_分類
 
 
                         ' Extent is taken from the From box, visible or not.
@@ -637,7 +637,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt06部門To.Top = .mintPosY
                         cbo06部門_T.Top = .mintPosY
                         lbl06部門NmTo.Top = .mintPosY
-                        lbl06部門Note.Top = .mintPosY + 22
+                        lbl06部門Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -719,8 +719,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo06部門_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 6.
-                        txt06部門From.Tag = 6
-                        txt06部門To.Tag = 6
+                        txt06部門From.Tag = C_部門
+                        txt06部門To.Tag = C_部門
 
                         ' The department row counts toward the header extent through its From box.
                         If intStartLine > txt06部門From.Top Then
@@ -753,7 +753,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt07仕入To.Top = .mintPosY
                         cbo07仕入_T.Top = .mintPosY
                         lbl07仕入NmTo.Top = .mintPosY
-                        lbl07仕入Note.Top = .mintPosY + 22
+                        lbl07仕入Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -828,8 +828,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo07仕入_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 7.
-                        txt07仕入From.Tag = 7
-                        txt07仕入To.Tag = 7
+                        txt07仕入From.Tag = C_仕入
+                        txt07仕入To.Tag = C_仕入
 
                         ' Extent is measured from the From box.
                         If intStartLine > txt07仕入From.Top Then
@@ -863,7 +863,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt08メーカーTo.Top = .mintPosY
                         cbo08メーカー_T.Top = .mintPosY
                         lbl08メーカーNmTo.Top = .mintPosY
-                        lbl08メーカーNote.Top = .mintPosY + 22
+                        lbl08メーカーNote.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -940,8 +940,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo08メーカー_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 8.
-                        txt08メーカーFrom.Tag = 8
-                        txt08メーカーTo.Tag = 8
+                        txt08メーカーFrom.Tag = C_メーカー
+                        txt08メーカーTo.Tag = C_メーカー
 
                         ' Extent is measured from the From box.
                         If intStartLine > txt08メーカーFrom.Top Then
@@ -975,7 +975,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt09クラスTo.Top = .mintPosY
                         cbo09クラス_T.Top = .mintPosY
                         lbl09クラスNmTo.Top = .mintPosY
-                        lbl09クラスNote.Top = .mintPosY + 22
+                        lbl09クラスNote.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1054,8 +1054,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         cbo09クラス_T.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 9.
-                        txt09クラスFrom.Tag = 9
-                        txt09クラスTo.Tag = 9
+                        txt09クラスFrom.Tag = C_クラス
+                        txt09クラスTo.Tag = C_クラス
 
                         ' Extent is measured from the From box even when the note hid it.
                         If intStartLine > txt09クラスFrom.Top Then
@@ -1085,7 +1085,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl10商品から.Top = .mintPosY
                         txt10商品To.Top = .mintPosY
                         lbl10商品NmTo.Top = .mintPosY
-                        lbl10商品Note.Top = .mintPosY + 22
+                        lbl10商品Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1183,7 +1183,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl11担当NmFrom.Top = .mintPosY
                         lbl11担当NmTo.Top = .mintPosY
                         ' The note sits 22 pixels under the row.
-                        lbl11担当Note.Top = .mintPosY + 22
+                        lbl11担当Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1247,8 +1247,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt11担当To.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 11.
-                        txt11担当From.Tag = 11
-                        txt11担当To.Tag = 11
+                        txt11担当From.Tag = C_担当
+                        txt11担当To.Tag = C_担当
 
                         ' Extent is measured from the From box.
                         If intStartLine > txt11担当From.Top Then
@@ -1280,7 +1280,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl12顧客NmFrom.Top = .mintPosY
                         lbl12顧客NmTo.Top = .mintPosY
-                        lbl12顧客Note.Top = .mintPosY + 22
+                        lbl12顧客Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1342,8 +1342,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt12顧客To.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 12.
-                        txt12顧客From.Tag = 12
-                        txt12顧客To.Tag = 12
+                        txt12顧客From.Tag = C_顧客
+                        txt12顧客To.Tag = C_顧客
 
                         If intStartLine > txt12顧客From.Top Then
                             intStartLine = txt12顧客From.Top
@@ -1374,7 +1374,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl13客層NmFrom.Top = .mintPosY
                         lbl13客層NmTo.Top = .mintPosY
-                        lbl13客層Note.Top = .mintPosY + 22
+                        lbl13客層Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1436,8 +1436,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt13客層To.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 13.
-                        txt13客層From.Tag = 13
-                        txt13客層To.Tag = 13
+                        txt13客層From.Tag = C_客層
+                        txt13客層To.Tag = C_客層
 
                         If intStartLine > txt13客層From.Top Then
                             intStartLine = txt13客層From.Top
@@ -1468,7 +1468,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl14酒級NmFrom.Top = .mintPosY
                         lbl14酒級NmTo.Top = .mintPosY
-                        lbl14酒級Note.Top = .mintPosY + 22
+                        lbl14酒級Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1560,7 +1560,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl15レジ番号NmFrom.Top = .mintPosY
                         lbl15レジ番号NmTo.Top = .mintPosY
-                        lbl15レジ番号Note.Top = .mintPosY + 22
+                        lbl15レジ番号Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1650,7 +1650,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl16棚番号から.Top = .mintPosY
                         txt16棚番号To.Top = .mintPosY
                         lbl16棚番号NmTo.Top = .mintPosY
-                        lbl16棚番号Note.Top = .mintPosY + 22
+                        lbl16棚番号Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1708,8 +1708,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt16棚番号From.MaxLength = .mintNnsMaxByte
                         txt16棚番号To.MaxLength = .mintNnsMaxByte
                         ' Both boxes carry Tag 16.
-                        txt16棚番号From.Tag = 16
-                        txt16棚番号To.Tag = 16
+                        txt16棚番号From.Tag = C_棚番号
+                        txt16棚番号To.Tag = C_棚番号
 
                         If intStartLine > txt16棚番号From.Top Then
                             intStartLine = txt16棚番号From.Top
@@ -1740,7 +1740,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl17端末番号NmFrom.Top = .mintPosY
                         lbl17端末番号NmTo.Top = .mintPosY
-                        lbl17端末番号Note.Top = .mintPosY + 22
+                        lbl17端末番号Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1800,8 +1800,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt17端末番号To.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 17.
-                        txt17端末番号From.Tag = 17
-                        txt17端末番号To.Tag = 17
+                        txt17端末番号From.Tag = C_端末番号
+                        txt17端末番号To.Tag = C_端末番号
 
                         If intStartLine > txt17端末番号From.Top Then
                             intStartLine = txt17端末番号From.Top
@@ -1832,7 +1832,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl18区分NmFrom.Top = .mintPosY
                         lbl18区分NmTo.Top = .mintPosY
-                        lbl18区分Note.Top = .mintPosY + 22
+                        lbl18区分Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -1924,7 +1924,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl19振替区分NmFrom.Top = .mintPosY
                         lbl19振替区分NmTo.Top = .mintPosY
-                        lbl19振替区分Note.Top = .mintPosY + 22
+                        lbl19振替区分Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2016,7 +2016,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl20伝票番号NmFrom.Top = .mintPosY
                         lbl20伝票番号NmTo.Top = .mintPosY
-                        lbl20伝票番号Note.Top = .mintPosY + 22
+                        lbl20伝票番号Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2109,7 +2109,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl21特売NmFrom.Top = .mintPosY
                         lbl21特売NmTo.Top = .mintPosY
-                        lbl21特売Note.Top = .mintPosY + 22
+                        lbl21特売Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2201,7 +2201,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl22委託NmFrom.Top = .mintPosY
                         lbl22委託NmTo.Top = .mintPosY
-                        lbl22委託Note.Top = .mintPosY + 22
+                        lbl22委託Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2261,8 +2261,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt22委託To.MaxLength = .mintNnsMaxByte
 
                         ' Both boxes carry Tag 22.
-                        txt22委託From.Tag = 22
-                        txt22委託To.Tag = 22
+                        txt22委託From.Tag = C_委託
+                        txt22委託To.Tag = C_委託
 
                         If intStartLine > txt22委託From.Top Then
                             intStartLine = txt22委託From.Top
@@ -2294,7 +2294,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl23移動先店舗NmFrom.Top = .mintPosY
                         lbl23移動先店舗NmTo.Top = .mintPosY
-                        lbl23移動先店舗Note.Top = .mintPosY + 22
+                        lbl23移動先店舗Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2386,7 +2386,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl24年月NmFrom.Top = .mintPosY
                         lbl24年月NmTo.Top = .mintPosY
-                        lbl24年月Note.Top = .mintPosY + 22
+                        lbl24年月Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2478,7 +2478,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl25伝票日付NmFrom.Top = .mintPosY
                         lbl25伝票日付NmTo.Top = .mintPosY
-                        lbl25伝票日付Note.Top = .mintPosY + 22
+                        lbl25伝票日付Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2570,7 +2570,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl26入荷日付NmFrom.Top = .mintPosY
                         lbl26入荷日付NmTo.Top = .mintPosY
-                        lbl26入荷日付Note.Top = .mintPosY + 22
+                        lbl26入荷日付Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2660,7 +2660,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl27発注日付NmFrom.Top = .mintPosY
                         lbl27発注日付NmTo.Top = .mintPosY
-                        lbl27発注日付Note.Top = .mintPosY + 22
+                        lbl27発注日付Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2751,7 +2751,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         lbl28ダミー1から.Top = .mintPosY
                         txt28ダミー1To.Top = .mintPosY
                         lbl28ダミー1NmTo.Top = .mintPosY
-                        lbl28ダミー1Note.Top = .mintPosY + 22
+                        lbl28ダミー1Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2840,7 +2840,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl29ダミー2NmFrom.Top = .mintPosY
                         lbl29ダミー2NmTo.Top = .mintPosY
-                        lbl29ダミー2Note.Top = .mintPosY + 22
+                        lbl29ダミー2Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then
@@ -2929,7 +2929,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                         lbl30ダミー3NmFrom.Top = .mintPosY
                         lbl30ダミー3NmTo.Top = .mintPosY
-                        lbl30ダミー3Note.Top = .mintPosY + 22
+                        lbl30ダミー3Note.Top = .mintPosY + C_Top_Note
 
                         ' Standard index rule for mTxtBox.
                         If .mintIndex = 1 Then

@@ -183,44 +183,44 @@ Partial Public Class mFrmSYOHN_H_Out
         Me.Top = 0
         '項目初期値
         '店舗
-        If gudt項目Data(3).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = C_ON Then
             Call subGetTenpoNM()
         End If
 
-        If gudt項目Data(4).mintFlag = 1 Then
+        If gudt項目Data(C_大分類).mintFlag = C_ON Then
             Call subGetDbnriNM()
         End If
 
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = C_ON Then
             Call subGetBunriNM()
         End If
 
-        If gudt項目Data(6).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = C_ON Then
             Call subGetBumonNM()
         End If
 
-        If gudt項目Data(7).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = C_ON Then
             Call subGetSiireNM()
         End If
 
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = C_ON Then
             Call subGetMakerNM()
         End If
 
-        If gudt項目Data(9).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = C_ON Then
             Call subGetClassNM()
         End If
 
-        If gudt項目Data(11).mintFlag = 1 Then
+        If gudt項目Data(C_担当).mintFlag = C_ON Then
             Call subGetTantoNM()
         End If
 
         ' C_レジ番号 is item 15 and C_酒級 is item 14.
-        If gudt項目Data(C_レジ番号).mintFlag = 1 Then
+        If gudt項目Data(C_レジ番号).mintFlag = C_ON Then
             Call subGetRegmfNM()
         End If
 
-        If gudt項目Data(C_酒級).mintFlag = 1 Then
+        If gudt項目Data(C_酒級).mintFlag = C_ON Then
             Call subGetSnameNM()
         End If
 

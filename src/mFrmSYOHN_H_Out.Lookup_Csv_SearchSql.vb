@@ -8,21 +8,21 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subChangeState(ByVal mode As Integer)
         If mode = 0 Then
-            Fkey(3) = False
+            Fkey(F中止) = False
         Else
-            Fkey(3) = True
+            Fkey(F中止) = True
         End If
 
         If mbln有効(0) = False Then
-            Fkey(5) = True  'プレビュー
-            Fkey(6) = True  'ＣＳＶ書出し
-            Fkey(7) = True  '確定
-            Fkey(8) = True  '1画面へ
+            Fkey(F印刷) = True
+            Fkey(F即印刷) = True
+            Fkey(FＰＤＦ) = True
+            Fkey(FＣＳＶ) = True
         Else
-            Fkey(5) = False 'プレビュー
-            Fkey(6) = False  'ＣＳＶ書出し
-            Fkey(7) = False '確定
-            Fkey(8) = False  '1画面へ
+            Fkey(F印刷) = False
+            Fkey(F即印刷) = False
+            Fkey(FＰＤＦ) = False
+            Fkey(FＣＳＶ) = False
         End If
         '共通ファンクション(Function可変)
         Call subFkey_Function()
@@ -49,8 +49,8 @@ Partial Public Class mFrmSYOHN_H_Out
                     ' To box in use, the store range is passed only if the compared From and To
                     ' texts are equal. Otherwise the store From value is used for both bounds. The
                     ' store text must be numeric, or CLng throws.
-                    If gudt項目Data(3).mintFlag = 1 Then
-                        If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintFlag = C_ON Then
+                        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt15レジ番号From.Text = txt15レジ番号To.Text Then
                                 .mlngInCond1_From = CLng(txt03店舗From.Text)
                                 .mlngInCond1_To = CLng(txt03店舗To.Text)
@@ -61,8 +61,8 @@ Partial Public Class mFrmSYOHN_H_Out
                         End If
                     End If
                 Case 10
-                    If gudt項目Data(3).mintFlag = 1 Then
-                        If gudt項目Data(3).mintToTxtFlag = 1 Then
+                    If gudt項目Data(C_店舗).mintFlag = C_ON Then
+                        If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                             If txt10商品From.Text = txt10商品To.Text Then
                                 .mlngInCond1_From = CLng(txt03店舗From.Text)
                                 .mlngInCond1_To = CLng(txt03店舗To.Text)
@@ -263,7 +263,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Select Case gobjCommDB.mintCSV_Write_Status
             Case 0
                 CntFP.mcntFPstrMsg = "ＣＳＶ書出し中です。"
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
                 '見出し書出し処理
                 If fncCSV_Write_Head() Then
                     '項目書出し処理
@@ -272,7 +272,7 @@ Partial Public Class mFrmSYOHN_H_Out
                         ' "000000000123".
                         gobjCommDB.psbログ出力(gstrPGMID & ",商品マスターcsv出力 ,担当者 : " & Format(glngIni担当者, "000000000000"))
                         CntFP.mcntFPstrMsg = "ＣＳＶ書出し終了しました。"
-                        CntFP.cntsubFP_Disp(5)
+                        CntFP.cntsubFP_Disp(e_FNC.MASTER)
                         ' The path is remembered for next time only after every row has been
                         ' written.
                         gstrIniCSV_WRITE_PATHLast = gobjCommDB.mstrCSV_Write_Path
@@ -345,7 +345,7 @@ Partial Public Class mFrmSYOHN_H_Out
         For Each drwRow As DataRow In gDBTable.Rows
             intCo += 1             'レコードカウント
             gcntFP.mcntFPintPbar(1) = intCo         'パーセント設定
-            gcntFP.cntsubFP_Disp(6) 'パーセント表示
+            gcntFP.cntsubFP_Disp(e_FNC.PRINT) 'パーセント表示
 
             strOutBuf = ""
             For intCol As Integer = 0 To intColCo - 1
@@ -365,85 +365,85 @@ Partial Public Class mFrmSYOHN_H_Out
 
     Private Sub txt3店舗From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt03店舗From.DoubleClick
 
-        intTag = 3
+        intTag = C_店舗
         Call subHome_Key_Down(intTag)
 
     End Sub
 
     Private Sub txt3店舗To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt03店舗To.DoubleClick
 
-        intTag = 3
+        intTag = C_店舗
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt4大分類From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類From.DoubleClick
 
-        intTag = 4
+        intTag = C_大分類
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt4大分類To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類To.DoubleClick
 
-        intTag = 4
+        intTag = C_大分類
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt5分類From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類From.DoubleClick
-        intTag = 5
+        intTag = C_分類
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt5分類To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類To.DoubleClick
 
-        intTag = 5
+        intTag = C_分類
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt6部門From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門From.DoubleClick
 
-        intTag = 6
+        intTag = C_部門
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt6部門To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門To.DoubleClick
 
-        intTag = 6
+        intTag = C_部門
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt7仕入From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入From.DoubleClick
 
-        intTag = 7
+        intTag = C_仕入
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt7仕入To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入To.DoubleClick
 
-        intTag = 7
+        intTag = C_仕入
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt8メーカーFrom_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーFrom.DoubleClick
 
-        intTag = 8
+        intTag = C_メーカー
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt8メーカーTo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーTo.DoubleClick
 
-        intTag = 8
+        intTag = C_メーカー
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt9クラスFrom_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスFrom.DoubleClick
 
-        intTag = 9
+        intTag = C_クラス
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt9クラスTo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスTo.DoubleClick
 
-        intTag = 9
+        intTag = C_クラス
         Call subHome_Key_Down(intTag)
     End Sub
 
@@ -461,23 +461,23 @@ Partial Public Class mFrmSYOHN_H_Out
 
     Private Sub txt11担当From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当From.DoubleClick
 
-        intTag = 11
+        intTag = C_担当
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt11担当To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当To.DoubleClick
-        intTag = 11
+        intTag = C_担当
         Call subHome_Key_Down(intTag)
     End Sub
 
     Private Sub txt12顧客From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt12顧客From.DoubleClick
-        intTag = 12
+        intTag = C_顧客
         Call subHome_Key_Down(intTag)
 
     End Sub
 
     Private Sub txt12顧客To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt12顧客To.DoubleClick
-        intTag = 12
+        intTag = C_顧客
         Call subHome_Key_Down(intTag)
     End Sub
 

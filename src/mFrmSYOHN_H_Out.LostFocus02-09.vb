@@ -62,10 +62,10 @@ Partial Public Class mFrmSYOHN_H_Out
                 Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
                 ' When FncGET_MSG returns False, mcntFPstrMsg keeps whatever text it held before.
                 ' The display, the refocus and the error flag below still happen.
-                If objCommDB.FncGET_MSG(16, 16) = True Then
+                If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                     CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
                 End If
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
                 ' Focus is sent to the To field whichever side of the range was entered last.
                 Me.txt02時間To.Focus()
                 mblnERR_On = True
@@ -77,7 +77,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' The shared message text is emptied and shown again, so a valid range here also
                 ' blanks any text left by another field's check.
                 CntFP.mcntFPstrMsg = ""
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
 
         End If
@@ -114,7 +114,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' The Long default is put in as text without a lookup, so the name label keeps its
                 ' current content. Focus goes back to this field so the default is seen before
                 ' moving on.
-                Me.txt03店舗From.Text = gudt項目Data(3).mlngInitFrom
+                Me.txt03店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
 
                 Me.txt03店舗From.Focus()
                 mblnERR_On = True
@@ -181,7 +181,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt03店舗To.Text = Nothing Then
 
-                Me.txt03店舗To.Text = gudt項目Data(3).mlngInitTo
+                Me.txt03店舗To.Text = gudt項目Data(C_店舗).mlngInitTo
 
                 Me.txt03店舗To.Focus()
                 mblnERR_On = True
@@ -213,17 +213,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt03店舗From.Text) > Val(Me.txt03店舗To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt03店舗To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -253,7 +253,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt04大分類From.Text = Nothing Then
 
-                Me.txt04大分類From.Text = gudt項目Data(4).mlngInitFrom
+                Me.txt04大分類From.Text = gudt項目Data(C_大分類).mlngInitFrom
 
                 Me.txt04大分類From.Focus()
                 mblnERR_On = True
@@ -310,7 +310,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt04大分類To.Text = Nothing Then
 
-                Me.txt04大分類To.Text = gudt項目Data(4).mlngInitTo
+                Me.txt04大分類To.Text = gudt項目Data(C_大分類).mlngInitTo
 
 
                 Me.txt04大分類To.Focus()
@@ -342,17 +342,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt04大分類From.Text) > Val(Me.txt04大分類To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt04大分類To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -382,7 +382,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt05分類From.Text = Nothing Then
 
-                Me.txt05分類From.Text = gudt項目Data(5).mlngInitFrom
+                Me.txt05分類From.Text = gudt項目Data(C_分類).mlngInitFrom
 
                 Me.txt05分類From.Focus()
                 mblnERR_On = True
@@ -436,7 +436,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt05分類To.Text = Nothing Then
 
-                Me.txt05分類To.Text = gudt項目Data(5).mlngInitTo
+                Me.txt05分類To.Text = gudt項目Data(C_分類).mlngInitTo
 
                 Me.txt05分類To.Focus()
                 mblnERR_On = True
@@ -464,17 +464,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt05分類From.Text) > Val(Me.txt05分類To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt05分類To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -504,7 +504,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt06部門From.Text = Nothing Then
 
-                Me.txt06部門From.Text = gudt項目Data(6).mlngInitFrom
+                Me.txt06部門From.Text = gudt項目Data(C_部門).mlngInitFrom
 
                 Me.txt06部門From.Focus()
                 mblnERR_On = True
@@ -558,7 +558,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt06部門To.Text = Nothing Then
 
-                Me.txt06部門To.Text = gudt項目Data(6).mlngInitTo
+                Me.txt06部門To.Text = gudt項目Data(C_部門).mlngInitTo
 
                 Me.txt06部門To.Focus()
                 mblnERR_On = True
@@ -588,17 +588,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt06部門From.Text) > Val(Me.txt06部門To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt06部門To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -628,7 +628,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt07仕入From.Text = Nothing Then
 
-                Me.txt07仕入From.Text = gudt項目Data(7).mlngInitFrom
+                Me.txt07仕入From.Text = gudt項目Data(C_仕入).mlngInitFrom
 
                 Me.txt07仕入From.Focus()
                 mblnERR_On = True
@@ -684,7 +684,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt07仕入To.Text = Nothing Then
 
-                Me.txt07仕入To.Text = gudt項目Data(7).mlngInitTo
+                Me.txt07仕入To.Text = gudt項目Data(C_仕入).mlngInitTo
 
                 Me.txt07仕入To.Focus()
                 mblnERR_On = True
@@ -714,17 +714,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt07仕入From.Text) > Val(Me.txt07仕入To.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt07仕入To.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -754,7 +754,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt08メーカーFrom.Text = Nothing Then
 
-                Me.txt08メーカーFrom.Text = gudt項目Data(8).mlngInitFrom
+                Me.txt08メーカーFrom.Text = gudt項目Data(C_メーカー).mlngInitFrom
 
                 Me.txt08メーカーFrom.Focus()
                 mblnERR_On = True
@@ -811,7 +811,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt08メーカーTo.Text = Nothing Then
 
-                Me.txt08メーカーTo.Text = gudt項目Data(8).mlngInitTo
+                Me.txt08メーカーTo.Text = gudt項目Data(C_メーカー).mlngInitTo
 
                 Me.txt08メーカーTo.Focus()
                 mblnERR_On = True
@@ -841,17 +841,17 @@ Partial Public Class mFrmSYOHN_H_Out
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt08メーカーFrom.Text) > Val(Me.txt08メーカーTo.Text) Then
             Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(16, 16) = True Then
+            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                 CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
             End If
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt08メーカーTo.Focus()
             mblnERR_On = True
 
             objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False
@@ -881,7 +881,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             If Me.txt09クラスFrom.Text = Nothing Then
 
-                Me.txt09クラスFrom.Text = gudt項目Data(9).mlngInitFrom
+                Me.txt09クラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom
 
                 Me.txt09クラスFrom.Focus()
                 mblnERR_On = True

@@ -29,7 +29,7 @@ Partial Public Class mFrmSYOHN_H_Out
             ElseIf txt09クラスTo.Text = vbNullString Then
                 ' A blank field is refilled with the configured default for the To end. Focus is
                 ' kept here and mblnERR_On is raised so the entry is not treated as finished.
-                txt09クラスTo.Text = gudt項目Data(9).mlngInitTo
+                txt09クラスTo.Text = gudt項目Data(C_クラス).mlngInitTo
                 txt09クラスTo.Focus()
                 mblnERR_On = True
             Else
@@ -63,19 +63,19 @@ Partial Public Class mFrmSYOHN_H_Out
             With gobjCommDB
                 ' If the message cannot be fetched, mcntFPstrMsg keeps its previous text, and that
                 ' text is what gets displayed.
-                If .FncGET_MSG(16, 16) Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
             End With
 
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             txt09クラスTo.Focus()
             mblnERR_On = True
         Else
             ' A valid range clears the panel message, including an error left there by another
             ' field.
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
         ' The cancel flag is cleared on every exit, so one cancel suppresses checks for one
         ' LostFocus only.
@@ -105,7 +105,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 txt10商品From.Text = gudt項目Data(C_商品).mlngInitFrom
                 txt10商品From.Focus()
                 mblnERR_On = True
-            ElseIf gudt項目Data(C_商品).mintFlag = 1 Then '１：指定がある
+            ElseIf gudt項目Data(C_商品).mintFlag = C_ON Then '１：指定がある
                 '範囲指定
                 If gudt項目Data(C_商品).mintToTxtFlag = 1 Then
                     '店舗の範囲指定が無い場合
@@ -189,7 +189,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 txt10商品To.Text = gudt項目Data(C_商品).mlngInitTo
                 txt10商品To.Focus()
                 mblnERR_On = True
-            ElseIf gudt項目Data(C_商品).mintFlag = 1 Then
+            ElseIf gudt項目Data(C_商品).mintFlag = C_ON Then
                 '範囲指定
                 If gudt項目Data(C_商品).mintToTxtFlag = 1 Then
                     If txt03店舗From.Text = txt03店舗To.Text Then
@@ -248,17 +248,17 @@ Partial Public Class mFrmSYOHN_H_Out
         ElseIf Val(txt10商品From.Text) > Val(txt10商品To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
-                If .FncGET_MSG(16, 16) Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
             End With
 
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             txt10商品To.Focus()
             mblnERR_On = True
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
         mblnChk_Cancel = False
     End Sub
@@ -282,7 +282,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If mblnChk_Cancel = True Or txt11担当From.NnsErrValue = True Then
                 'キャンセルボタンが押された時の処理
             ElseIf txt11担当From.Text = vbNullString Then
-                txt11担当From.Text = gudt項目Data(11).mlngInitFrom
+                txt11担当From.Text = gudt項目Data(C_担当).mlngInitFrom
                 txt11担当From.Focus()
                 mblnERR_On = True
             Else
@@ -322,7 +322,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If mblnChk_Cancel = True Or txt11担当To.NnsErrValue = True Then
                 'キャンセルボタンが押された時の処理
             ElseIf txt11担当To.Text = vbNullString Then
-                txt11担当To.Text = gudt項目Data(11).mlngInitTo
+                txt11担当To.Text = gudt項目Data(C_担当).mlngInitTo
                 txt11担当To.Focus()
                 mblnERR_On = True
             Else
@@ -345,17 +345,17 @@ Partial Public Class mFrmSYOHN_H_Out
         ElseIf Val(txt11担当From.Text) > Val(txt11担当To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
-                If .FncGET_MSG(16, 16) Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
             End With
 
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             txt11担当To.Focus()
             mblnERR_On = True
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
         mblnChk_Cancel = False
 
@@ -380,7 +380,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If mblnChk_Cancel = True Or txt12顧客From.NnsErrValue = True Then
                 'キャンセルボタンが押された時の処理
             ElseIf txt12顧客From.Text = vbNullString Then
-                txt12顧客From.Text = gudt項目Data(12).mlngInitFrom
+                txt12顧客From.Text = gudt項目Data(C_顧客).mlngInitFrom
                 txt12顧客From.Focus()
                 mblnERR_On = True
             Else
@@ -430,7 +430,7 @@ Partial Public Class mFrmSYOHN_H_Out
             If mblnChk_Cancel = True Or txt12顧客To.NnsErrValue = True Then
                 'キャンセルボタンが押された時の処理
             ElseIf txt12顧客To.Text = vbNullString Then
-                txt12顧客To.Text = gudt項目Data(12).mlngInitTo
+                txt12顧客To.Text = gudt項目Data(C_顧客).mlngInitTo
                 txt12顧客To.Focus()
                 mblnERR_On = True
             Else
@@ -460,17 +460,17 @@ Partial Public Class mFrmSYOHN_H_Out
         ElseIf Val(txt12顧客From.Text) > Val(txt12顧客To.Text) Then
             'ｴﾗｰﾒｯｾｰｼﾞ表示
             With gobjCommDB
-                If .FncGET_MSG(16, 16) Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
             End With
 
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             txt12顧客To.Focus()
             mblnERR_On = True
         Else
             CntFP.mcntFPstrMsg = ""
-            Call CntFP.cntsubFP_Disp(5)
+            Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
         mblnChk_Cancel = False
     End Sub
@@ -487,7 +487,7 @@ Partial Public Class mFrmSYOHN_H_Out
         ElseIf txt13客層From.Text = vbNullString Then
             ' The From handlers for customer type and liquor grade only fill a blank with its
             ' default; they perform no lookup and no range test.
-            txt13客層From.Text = gudt項目Data(13).mlngInitFrom
+            txt13客層From.Text = gudt項目Data(C_客層).mlngInitFrom
             txt13客層From.Focus()
             mblnERR_On = True
         End If
@@ -504,7 +504,7 @@ Partial Public Class mFrmSYOHN_H_Out
             'キャンセルボタンが押された時の処理
         Else
             If txt13客層To.Text = vbNullString Then
-                txt13客層To.Text = gudt項目Data(13).mlngInitTo
+                txt13客層To.Text = gudt項目Data(C_客層).mlngInitTo
                 txt13客層To.Focus()
                 mblnERR_On = True
             End If
@@ -516,19 +516,19 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 'ｴﾗｰﾒｯｾｰｼﾞ表示
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
 
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
 
                 txt13客層To.Focus()
                 mblnERR_On = True
             Else
                 CntFP.mcntFPstrMsg = ""
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
         mblnChk_Cancel = False
@@ -573,18 +573,18 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(txt14酒級From.Text) > Val(txt14酒級To.Text) Then
                 'ｴﾗｰﾒｯｾｰｼﾞ表示
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
                 End With
 
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                 txt14酒級To.Focus()
                 mblnERR_On = True
             Else
                 CntFP.mcntFPstrMsg = ""
-                Call CntFP.cntsubFP_Disp(5)
+                Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
         mblnChk_Cancel = False
@@ -615,10 +615,10 @@ Partial Public Class mFrmSYOHN_H_Out
                 txt15レジ番号From.Text = gudt項目Data(C_レジ番号).mlngInitFrom
                 txt15レジ番号From.Focus()
                 mblnERR_On = True
-            ElseIf gudt項目Data(3).mintFlag = 1 Then '１：指定がある
+            ElseIf gudt項目Data(C_店舗).mintFlag = C_ON Then '１：指定がある
 
                 '範囲指定
-                If gudt項目Data(3).mintToTxtFlag = 1 Then
+                If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                     '店舗の範囲指定が無い場合
                     If txt03店舗From.Text = txt03店舗To.Text Then
 

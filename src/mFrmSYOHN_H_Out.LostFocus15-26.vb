@@ -45,12 +45,12 @@ Partial Public Class mFrmSYOHN_H_Out
                 mblnERR_On = True
 
                 'ベリファイ機能を使用しない場合
-            ElseIf gudt項目Data(3).mintFlag = 1 Then
+            ElseIf gudt項目Data(C_店舗).mintFlag = C_ON Then
                 Dim wdRow As Data.DataRow
                 ' With this flag on, a register name is shown only when store From and store To
                 ' are equal, because the lookup key takes a single store code. With a store range
                 ' the label is cleared.
-                If gudt項目Data(3).mintToTxtFlag = 1 Then
+                If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
 
                     If Me.txt03店舗From.Text = Me.txt03店舗To.Text Then
 
@@ -113,10 +113,10 @@ Partial Public Class mFrmSYOHN_H_Out
             With gobjCommDB
                 ' When no message is found, mcntFPstrMsg keeps its previous text, and that text is
                 ' what the display shows.
-                If .FncGET_MSG(16, 16) = True Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                 ' Focus goes to the To field rather than From, so the user corrects the end value.
                 Me.txt15レジ番号To.Focus()
@@ -129,7 +129,7 @@ Partial Public Class mFrmSYOHN_H_Out
             CntFP.mcntFPstrMsg = ""
             ' mcntFPstrMsg is shared, so clearing it on a valid range also removes a warning
             ' raised earlier by any other field.
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         ' The cancel flag covers a single exit. It is reset here on every path so the next field
@@ -156,7 +156,7 @@ Partial Public Class mFrmSYOHN_H_Out
         ElseIf Me.txt16棚番号From.Text = Nothing Then
 
             ' The default is written without padding, e.g. 5 becomes "5".
-            Me.txt16棚番号From.Text = CStr(gudt項目Data(16).mlngInitFrom)
+            Me.txt16棚番号From.Text = CStr(gudt項目Data(C_棚番号).mlngInitFrom)
 
             Me.txt16棚番号From.Focus()
             mblnERR_On = True
@@ -185,7 +185,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 ' After the default is filled, the range check below still runs in the same pass,
                 ' comparing From with the new default.
-                Me.txt16棚番号To.Text = CStr(gudt項目Data(16).mlngInitTo)
+                Me.txt16棚番号To.Text = CStr(gudt項目Data(C_棚番号).mlngInitTo)
 
                 Me.txt16棚番号To.Focus()
                 mblnERR_On = True
@@ -198,10 +198,10 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 ' Same numeric comparison as the register range.
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt16棚番号To.Focus()
 
@@ -211,7 +211,7 @@ Partial Public Class mFrmSYOHN_H_Out
             Else
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -234,7 +234,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ElseIf Me.txt17端末番号From.Text = Nothing Then
 
-            Me.txt17端末番号From.Text = CStr(gudt項目Data(17).mlngInitFrom)
+            Me.txt17端末番号From.Text = CStr(gudt項目Data(C_端末番号).mlngInitFrom)
 
             Me.txt17端末番号From.Focus()
             mblnERR_On = True
@@ -259,7 +259,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Else
             If Me.txt17端末番号To.Text = Nothing Then
 
-                Me.txt17端末番号To.Text = CStr(gudt項目Data(17).mlngInitTo)
+                Me.txt17端末番号To.Text = CStr(gudt項目Data(C_端末番号).mlngInitTo)
 
                 Me.txt17端末番号To.Focus()
                 mblnERR_On = True
@@ -271,10 +271,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt17端末番号From.Text) > Val(Me.txt17端末番号To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt17端末番号To.Focus()
 
@@ -285,7 +285,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -345,10 +345,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt18区分From.Text) > Val(Me.txt18区分To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt18区分To.Focus()
 
@@ -359,7 +359,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -419,10 +419,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt19振替区分From.Text) > Val(Me.txt19振替区分To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt19振替区分To.Focus()
 
@@ -433,7 +433,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -493,10 +493,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt20伝票番号From.Text) > Val(Me.txt20伝票番号To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt20伝票番号To.Focus()
 
@@ -507,7 +507,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -567,10 +567,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt21特売From.Text) > Val(Me.txt21特売To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt21特売To.Focus()
 
@@ -581,7 +581,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -604,7 +604,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ElseIf Me.txt22委託From.Text = Nothing Then
 
-            Me.txt22委託From.Text = CStr(gudt項目Data(22).mlngInitFrom)
+            Me.txt22委託From.Text = CStr(gudt項目Data(C_委託).mlngInitFrom)
 
             Me.txt22委託From.Focus()
             mblnERR_On = True
@@ -629,7 +629,7 @@ Partial Public Class mFrmSYOHN_H_Out
         Else
             If Me.txt22委託To.Text = Nothing Then
 
-                Me.txt22委託To.Text = CStr(gudt項目Data(22).mlngInitTo)
+                Me.txt22委託To.Text = CStr(gudt項目Data(C_委託).mlngInitTo)
 
                 Me.txt22委託To.Focus()
                 mblnERR_On = True
@@ -641,10 +641,10 @@ Partial Public Class mFrmSYOHN_H_Out
             If Val(Me.txt22委託From.Text) > Val(Me.txt22委託To.Text) Then
 
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt22委託To.Focus()
 
@@ -655,7 +655,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -779,10 +779,10 @@ Partial Public Class mFrmSYOHN_H_Out
             ' As with the register range, this check is outside the If above. It therefore also
             ' runs after the home-flag and input-error paths, but not after a cancel.
             With gobjCommDB
-                If .FncGET_MSG(16, 16) = True Then
+                If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                     CntFP.mcntFPstrMsg = .mstrMsg_1
                 End If
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                 Me.txt23移動先店舗To.Focus()
 
@@ -793,7 +793,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '   メッセージを消す
             CntFP.mcntFPstrMsg = ""
-            CntFP.cntsubFP_Disp(5)
+            CntFP.cntsubFP_Disp(e_FNC.MASTER)
         End If
 
         mblnChk_Cancel = False                          'キャンセルオフ（キャンセル終了）
@@ -857,10 +857,10 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' Both sides are fixed-width "0000/00" text, so the text comparison gives the same
                 ' order as the numbers it holds.
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt24年月To.Focus()
 
@@ -871,7 +871,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 
@@ -935,10 +935,10 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' Fixed-width "0000/00/00" text compares in numeric order, so this check is
                 ' reliable when both fields keep that format.
                 With gobjCommDB
-                    If .FncGET_MSG(16, 16) = True Then
+                    If .FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
                         CntFP.mcntFPstrMsg = .mstrMsg_1
                     End If
-                    CntFP.cntsubFP_Disp(5)
+                    CntFP.cntsubFP_Disp(e_FNC.MASTER)
 
                     Me.txt25伝票日付To.Focus()
 
@@ -949,7 +949,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
                 '   メッセージを消す
                 CntFP.mcntFPstrMsg = ""
-                CntFP.cntsubFP_Disp(5)
+                CntFP.cntsubFP_Disp(e_FNC.MASTER)
             End If
         End If
 

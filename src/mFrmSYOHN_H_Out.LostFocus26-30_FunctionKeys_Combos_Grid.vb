@@ -425,18 +425,18 @@ Partial Public Class mFrmSYOHN_H_Out
 
         Select Case e
             '１１．終了
-            Case 1
+            Case F終了
 
                 ' The connection is closed only when the global open flag shows it was opened.
                 If gblnDBOpen = True Then gobjCommDB.mcnnMate.Close()
                 Me.Close()
 
                 '１３．画面初期化
-            Case 3
+            Case F中止
                 sub画面初期化()
 
                 '６．プレビュー
-            Case 5
+            Case F印刷
 
                 'プレビュー画面を表示
                 gintPrintType = e_PrintType.Preview
@@ -447,7 +447,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 frmNew = Nothing
 
                 '７．印刷
-            Case 6
+            Case F即印刷
 
                 'プリンターへ印刷
                 gintPrintType = e_PrintType.Printer
@@ -456,7 +456,7 @@ Partial Public Class mFrmSYOHN_H_Out
                 frmNew = Nothing
 
                 '８．ＰＤＦ書出し
-            Case 7
+            Case FＰＤＦ
                 Dim intRet As Integer = fncPDFFile_Out()
 
                 If intRet = 0 Then
@@ -469,12 +469,12 @@ Partial Public Class mFrmSYOHN_H_Out
                 End If
 
                 '９．ＣＳＶ書出し
-            Case 8
+            Case FＣＳＶ
                 subＣＳＶ書出処理()
                 '１２．確定
-            Case 11
+            Case F検索
                 sub検索処理()
-            Case 12
+            Case F選択
                 subOutData_Set()
                 ' The out flag is raised only after subOutData_Set returns normally.
                 mblnOutFlag = True
@@ -590,7 +590,7 @@ Partial Public Class mFrmSYOHN_H_Out
     Public Sub subコンボボックスデータ設定()
         ' Only items whose flag is C_ON (in use) get their From/To combos bound; the indexes 3 to 9
         ' match items 03 to 09. Each To combo keeps its own position in a BindingContext of its own.
-        With gudt項目Data(3)
+        With gudt項目Data(C_店舗)
 
             If .mintFlag = C_ON Then
                 cbo03店舗_F.DataSource = gdtbTenpo
@@ -601,7 +601,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(4)
+        With gudt項目Data(C_大分類)
             If .mintFlag = C_ON Then
                 cbo04大分類_F.DataSource = gdtbDbnri
                 cbo04大分類_F.DisplayMember = "NM"
@@ -611,7 +611,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(5)
+        With gudt項目Data(C_分類)
             If .mintFlag = C_ON Then
                 cbo05分類_F.DataSource = gdtbBunri
                 cbo05分類_F.DisplayMember = "NM"
@@ -621,7 +621,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(6)
+        With gudt項目Data(C_部門)
             If .mintFlag = C_ON Then
                 cbo06部門_F.DataSource = gdtbBumon
                 cbo06部門_F.DisplayMember = "NM"
@@ -631,7 +631,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(7)
+        With gudt項目Data(C_仕入)
 
             If .mintFlag = C_ON Then
                 cbo07仕入_F.DataSource = gdtbSiire
@@ -642,7 +642,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(8)
+        With gudt項目Data(C_メーカー)
             If .mintFlag = C_ON Then
                 cbo08メーカー_F.DataSource = gdtbMaker
                 cbo08メーカー_F.DisplayMember = "NM"
@@ -652,7 +652,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End With
 
-        With gudt項目Data(9)
+        With gudt項目Data(C_クラス)
             If .mintFlag = C_ON Then
                 cbo09クラス_F.DataSource = gdtbClass
                 cbo09クラス_F.DisplayMember = "NM"

@@ -32,7 +32,7 @@ Partial Public Class mFrmSYOHN_H_Out
         If gintIni店舗 = 99999 Or gintIni店舗 = 0 Then
             ' gintIni店舗 of 99999 or 0 means no fixed store. The From box then takes the configured
             ' default, and the global store code and name are cleared.
-            txt03店舗From.Text = gudt項目Data(3).mlngInitFrom
+            txt03店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
             gintTenpo = 0
             lbl03店舗NmFrom.Text = vbNullString
             gstrTenpoNm = vbNullString
@@ -59,26 +59,26 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ' Fields 04 to 23 take their From default straight from gudt項目Data, except the store,
         ' which is handled above.
-        txt04大分類From.Text = gudt項目Data(4).mlngInitFrom
-        txt05分類From.Text = gudt項目Data(5).mlngInitFrom
-        txt06部門From.Text = gudt項目Data(6).mlngInitFrom
-        txt07仕入From.Text = gudt項目Data(7).mlngInitFrom
-        txt08メーカーFrom.Text = gudt項目Data(8).mlngInitFrom
-        txt09クラスFrom.Text = gudt項目Data(9).mlngInitFrom
+        txt04大分類From.Text = gudt項目Data(C_大分類).mlngInitFrom
+        txt05分類From.Text = gudt項目Data(C_分類).mlngInitFrom
+        txt06部門From.Text = gudt項目Data(C_部門).mlngInitFrom
+        txt07仕入From.Text = gudt項目Data(C_仕入).mlngInitFrom
+        txt08メーカーFrom.Text = gudt項目Data(C_メーカー).mlngInitFrom
+        txt09クラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom
         txt10商品From.Text = gudt項目Data(C_商品).mlngInitFrom
-        txt11担当From.Text = gudt項目Data(11).mlngInitFrom
-        txt12顧客From.Text = gudt項目Data(12).mlngInitFrom
-        txt13客層From.Text = gudt項目Data(13).mlngInitFrom
+        txt11担当From.Text = gudt項目Data(C_担当).mlngInitFrom
+        txt12顧客From.Text = gudt項目Data(C_顧客).mlngInitFrom
+        txt13客層From.Text = gudt項目Data(C_客層).mlngInitFrom
         txt14酒級From.Text = gudt項目Data(C_酒級).mlngInitFrom
         txt15レジ番号From.Text = gudt項目Data(C_レジ番号).mlngInitFrom
 
-        txt16棚番号From.Text = gudt項目Data(16).mlngInitFrom
-        txt17端末番号From.Text = gudt項目Data(17).mlngInitFrom
+        txt16棚番号From.Text = gudt項目Data(C_棚番号).mlngInitFrom
+        txt17端末番号From.Text = gudt項目Data(C_端末番号).mlngInitFrom
         txt18区分From.Text = gudt項目Data(C_区分).mlngInitFrom
         txt19振替区分From.Text = gudt項目Data(C_振替区分).mlngInitFrom
         txt20伝票番号From.Text = gudt項目Data(C_伝票番号).mlngInitFrom
         txt21特売From.Text = gudt項目Data(C_特売).mlngInitFrom
-        txt22委託From.Text = gudt項目Data(22).mlngInitFrom
+        txt22委託From.Text = gudt項目Data(C_委託).mlngInitFrom
         txt23移動先店舗From.Text = gudt項目Data(C_移動先店舗).mlngInitFrom
 
 
@@ -106,32 +106,32 @@ Partial Public Class mFrmSYOHN_H_Out
         '店舗
         If gintIni店舗 = 99999 Or gintIni店舗 = 0 Then
             ' As on the From side, 99999 or 0 means no fixed store.
-            txt03店舗To.Text = gudt項目Data(3).mlngInitTo
+            txt03店舗To.Text = gudt項目Data(C_店舗).mlngInitTo
         Else
             txt03店舗To.Text = gintIni店舗
         End If
 
         ' To defaults come from mlngInitTo, pairing with the mlngInitFrom values above.
-        txt04大分類To.Text = gudt項目Data(4).mlngInitTo
-        txt05分類To.Text = gudt項目Data(5).mlngInitTo
-        txt06部門To.Text = gudt項目Data(6).mlngInitTo
-        txt07仕入To.Text = gudt項目Data(7).mlngInitTo
-        txt08メーカーTo.Text = gudt項目Data(8).mlngInitTo
-        txt09クラスTo.Text = gudt項目Data(9).mlngInitTo
+        txt04大分類To.Text = gudt項目Data(C_大分類).mlngInitTo
+        txt05分類To.Text = gudt項目Data(C_分類).mlngInitTo
+        txt06部門To.Text = gudt項目Data(C_部門).mlngInitTo
+        txt07仕入To.Text = gudt項目Data(C_仕入).mlngInitTo
+        txt08メーカーTo.Text = gudt項目Data(C_メーカー).mlngInitTo
+        txt09クラスTo.Text = gudt項目Data(C_クラス).mlngInitTo
         txt10商品To.Text = gudt項目Data(C_商品).mlngInitTo
-        txt11担当To.Text = gudt項目Data(11).mlngInitTo
-        txt12顧客To.Text = gudt項目Data(12).mlngInitTo
-        txt13客層To.Text = gudt項目Data(13).mlngInitTo
+        txt11担当To.Text = gudt項目Data(C_担当).mlngInitTo
+        txt12顧客To.Text = gudt項目Data(C_顧客).mlngInitTo
+        txt13客層To.Text = gudt項目Data(C_客層).mlngInitTo
         txt14酒級To.Text = gudt項目Data(C_酒級).mlngInitTo
         txt15レジ番号To.Text = gudt項目Data(C_レジ番号).mlngInitTo
 
-        txt16棚番号To.Text = gudt項目Data(16).mlngInitTo
-        txt17端末番号To.Text = gudt項目Data(17).mlngInitTo
+        txt16棚番号To.Text = gudt項目Data(C_棚番号).mlngInitTo
+        txt17端末番号To.Text = gudt項目Data(C_端末番号).mlngInitTo
         txt18区分To.Text = gudt項目Data(C_区分).mlngInitTo
         txt19振替区分To.Text = gudt項目Data(C_振替区分).mlngInitTo
         txt20伝票番号To.Text = gudt項目Data(C_伝票番号).mlngInitTo
         txt21特売To.Text = gudt項目Data(C_特売).mlngInitTo
-        txt22委託To.Text = gudt項目Data(22).mlngInitTo
+        txt22委託To.Text = gudt項目Data(C_委託).mlngInitTo
         txt23移動先店舗To.Text = gudt項目Data(C_移動先店舗).mlngInitTo
 
         txt24年月To.Text = Format(CInt(Mid(gintSTART_Date, 1, 6)), "0000/00")
@@ -209,14 +209,14 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ' Only these entries are written. Any other index keeps whatever value it already had.
         ' They must be set before subFkey_Function reads them.
-        Fkey(1) = True
-        Fkey(3) = True
-        Fkey(5) = False
-        Fkey(6) = False
-        Fkey(7) = False
-        Fkey(8) = False
-        Fkey(13) = True
-        Fkey(17) = True
+        Fkey(F終了) = True
+        Fkey(F中止) = True
+        Fkey(F印刷) = False
+        Fkey(F即印刷) = False
+        Fkey(FＰＤＦ) = False
+        Fkey(FＣＳＶ) = False
+        Fkey(F担当) = True
+        Fkey(F設定) = True
 
         'ファンクションキー表示
         subFkey_Function()

@@ -7,7 +7,7 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Sub sub検索条件設定()
         'Fromと Toに入力がある場合は全項目WHERE条件
         '-- YYYYMMDD YYYYMMDD ----------------------------------------------------------------
-        If gudt項目Data(C_日付).mintFlag = 1 Then
+        If gudt項目Data(C_日付).mintFlag = C_ON Then
             ' Reached only when mintFlag is 1. Otherwise this item's gPara基本 entry is left
             ' untouched, so values from an earlier run stay in place. mintToTxtFlag 1 means the To
             ' box is in use, and the pair is stored as a real From–To range.
@@ -34,7 +34,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 時間 --------------------------------------------------------------------------
-        If gudt項目Data(C_時間).mintFlag = 1 Then
+        If gudt項目Data(C_時間).mintFlag = C_ON Then
             ' Same rule as the date block: To in use means a range, otherwise a single time with
             ' To copied from From.
             If gudt項目Data(C_時間).mintToTxtFlag = 1 Then
@@ -53,7 +53,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 店舗 --------------------------------------------------------------------------
-        If gudt項目Data(C_店舗).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = C_ON Then
             If gudt項目Data(C_店舗).mintToTxtFlag = 1 Then
                 gPara基本(C_店舗).blnWhereFlag = True
                 ' Codes pass through CLng, so leading zeros are lost ("007" becomes 7). A decimal
@@ -69,7 +69,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 大分類 ------------------------------------------------------------------------
-        If gudt項目Data(C_大分類).mintFlag = 1 Then
+        If gudt項目Data(C_大分類).mintFlag = C_ON Then
             If gudt項目Data(C_大分類).mintToTxtFlag = 1 Then
                 gPara基本(C_大分類).blnWhereFlag = True
                 ' Each block is independent of the others, so the order of the blocks does not
@@ -85,7 +85,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 分類 --------------------------------------------------------------------------
-        If gudt項目Data(C_分類).mintFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = C_ON Then
             If gudt項目Data(C_分類).mintToTxtFlag = 1 Then
                 gPara基本(C_分類).blnWhereFlag = True
                 gPara基本(C_分類).lngFrom = CLng(txt05分類From.Text)
@@ -98,7 +98,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 部門 --------------------------------------------------------------------------
-        If gudt項目Data(C_部門).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = C_ON Then
             If gudt項目Data(C_部門).mintToTxtFlag = 1 Then
                 gPara基本(C_部門).blnWhereFlag = True
                 gPara基本(C_部門).lngFrom = CLng(txt06部門From.Text)
@@ -111,7 +111,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 仕入先 ------------------------------------------------------------------------
-        If gudt項目Data(C_仕入).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = C_ON Then
             If gudt項目Data(C_仕入).mintToTxtFlag = 1 Then
                 gPara基本(C_仕入).blnWhereFlag = True
                 gPara基本(C_仕入).lngFrom = CLng(txt07仕入From.Text)
@@ -124,7 +124,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- メーカー ----------------------------------------------------------------------
-        If gudt項目Data(C_メーカー).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = C_ON Then
             If gudt項目Data(C_メーカー).mintToTxtFlag = 1 Then
                 gPara基本(C_メーカー).blnWhereFlag = True
                 gPara基本(C_メーカー).lngFrom = CLng(txt08メーカーFrom.Text)
@@ -137,7 +137,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- クラス ------------------------------------------------------------------------
-        If gudt項目Data(C_クラス).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = C_ON Then
             If gudt項目Data(C_クラス).mintToTxtFlag = 1 Then
                 gPara基本(C_クラス).blnWhereFlag = True
                 gPara基本(C_クラス).lngFrom = CLng(txt09クラスFrom.Text)
@@ -150,7 +150,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 商品 --------------------------------------------------------------------------
-        If gudt項目Data(C_商品).mintFlag = 1 Then
+        If gudt項目Data(C_商品).mintFlag = C_ON Then
             If gudt項目Data(C_商品).mintToTxtFlag = 1 Then
                 gPara基本(C_商品).blnWhereFlag = True
                 gPara基本(C_商品).lngFrom = CLng(txt10商品From.Text)
@@ -163,7 +163,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 担当 --------------------------------------------------------------------------
-        If gudt項目Data(C_担当).mintFlag = 1 Then
+        If gudt項目Data(C_担当).mintFlag = C_ON Then
             If gudt項目Data(C_担当).mintToTxtFlag = 1 Then
                 gPara基本(C_担当).blnWhereFlag = True
                 gPara基本(C_担当).lngFrom = CLng(txt11担当From.Text)
@@ -177,7 +177,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
 
         '-- 顧客 --------------------------------------------------------------------------
-        If gudt項目Data(C_顧客).mintFlag = 1 Then
+        If gudt項目Data(C_顧客).mintFlag = C_ON Then
             If gudt項目Data(C_顧客).mintToTxtFlag = 1 Then
                 gPara基本(C_顧客).blnWhereFlag = True
                 gPara基本(C_顧客).lngFrom = CLng(txt12顧客From.Text)
@@ -190,7 +190,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 客層 --------------------------------------------------------------------------
-        If gudt項目Data(C_客層).mintFlag = 1 Then
+        If gudt項目Data(C_客層).mintFlag = C_ON Then
             If gudt項目Data(C_客層).mintToTxtFlag = 1 Then
                 gPara基本(C_客層).blnWhereFlag = True
                 gPara基本(C_客層).lngFrom = CLng(txt13客層From.Text)
@@ -203,7 +203,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 酒級 --------------------------------------------------------------------------
-        If gudt項目Data(C_酒級).mintFlag = 1 Then
+        If gudt項目Data(C_酒級).mintFlag = C_ON Then
             If gudt項目Data(C_酒級).mintToTxtFlag = 1 Then
                 gPara基本(C_酒級).blnWhereFlag = True
                 gPara基本(C_酒級).lngFrom = CLng(txt14酒級From.Text)
@@ -216,7 +216,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- レジ番号 ----------------------------------------------------------------------
-        If gudt項目Data(C_レジ番号).mintFlag = 1 Then
+        If gudt項目Data(C_レジ番号).mintFlag = C_ON Then
             If gudt項目Data(C_レジ番号).mintToTxtFlag = 1 Then
                 gPara基本(C_レジ番号).blnWhereFlag = True
                 gPara基本(C_レジ番号).lngFrom = CLng(txt15レジ番号From.Text)
@@ -229,7 +229,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 棚番号 ------------------------------------------------------------------------
-        If gudt項目Data(C_棚番号).mintFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintFlag = C_ON Then
             If gudt項目Data(C_棚番号).mintToTxtFlag = 1 Then
                 gPara基本(C_棚番号).blnWhereFlag = True
                 gPara基本(C_棚番号).lngFrom = CLng(txt16棚番号From.Text)
@@ -242,7 +242,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 端末番号 ----------------------------------------------------------------------
-        If gudt項目Data(C_端末番号).mintFlag = 1 Then
+        If gudt項目Data(C_端末番号).mintFlag = C_ON Then
             If gudt項目Data(C_端末番号).mintToTxtFlag = 1 Then
                 gPara基本(C_端末番号).blnWhereFlag = True
                 gPara基本(C_端末番号).lngFrom = CLng(txt17端末番号From.Text)
@@ -255,7 +255,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 区分 --------------------------------------------------------------------------
-        If gudt項目Data(C_区分).mintFlag = 1 Then
+        If gudt項目Data(C_区分).mintFlag = C_ON Then
             If gudt項目Data(C_区分).mintToTxtFlag = 1 Then
                 gPara基本(C_区分).blnWhereFlag = True
                 gPara基本(C_区分).lngFrom = CLng(txt18区分From.Text)
@@ -268,7 +268,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 振替区分 ----------------------------------------------------------------------
-        If gudt項目Data(C_振替区分).mintFlag = 1 Then
+        If gudt項目Data(C_振替区分).mintFlag = C_ON Then
             If gudt項目Data(C_振替区分).mintToTxtFlag = 1 Then
                 gPara基本(C_振替区分).blnWhereFlag = True
                 gPara基本(C_振替区分).lngFrom = CLng(txt19振替区分From.Text)
@@ -281,7 +281,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 伝票番号 ----------------------------------------------------------------------
-        If gudt項目Data(C_伝票番号).mintFlag = 1 Then
+        If gudt項目Data(C_伝票番号).mintFlag = C_ON Then
             If gudt項目Data(C_伝票番号).mintToTxtFlag = 1 Then
                 gPara基本(C_伝票番号).blnWhereFlag = True
                 ' Slip numbers are held as Long, so an entry above 9,223,372,036,854,775,807
@@ -296,7 +296,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 特売 --------------------------------------------------------------------------
-        If gudt項目Data(C_特売).mintFlag = 1 Then
+        If gudt項目Data(C_特売).mintFlag = C_ON Then
             If gudt項目Data(C_特売).mintToTxtFlag = 1 Then
                 gPara基本(C_特売).blnWhereFlag = True
                 gPara基本(C_特売).lngFrom = CLng(txt21特売From.Text)
@@ -309,7 +309,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 委託 --------------------------------------------------------------------------
-        If gudt項目Data(C_委託).mintFlag = 1 Then
+        If gudt項目Data(C_委託).mintFlag = C_ON Then
             If gudt項目Data(C_委託).mintToTxtFlag = 1 Then
                 gPara基本(C_委託).blnWhereFlag = True
                 gPara基本(C_委託).lngFrom = CLng(txt22委託From.Text)
@@ -322,7 +322,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 移動先店舗 --------------------------------------------------------------------
-        If gudt項目Data(C_移動先店舗).mintFlag = 1 Then
+        If gudt項目Data(C_移動先店舗).mintFlag = C_ON Then
             If gudt項目Data(C_移動先店舗).mintToTxtFlag = 1 Then
                 gPara基本(C_移動先店舗).blnWhereFlag = True
                 ' The destination store is converted the same way as the store item, but it is
@@ -338,7 +338,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
 
         '-- 年月 --------------------------------------------------------------------------
-        If gudt項目Data(C_年月).mintFlag = 1 Then
+        If gudt項目Data(C_年月).mintFlag = C_ON Then
             ' The year-month block follows the same range-or-single rule as the date blocks.
             If gudt項目Data(C_年月).mintToTxtFlag = 1 Then
                 gPara基本(C_年月).blnWhereFlag = True
@@ -354,7 +354,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 伝票日付 ----------------------------------------------------------------------
-        If gudt項目Data(C_伝票日付).mintFlag = 1 Then
+        If gudt項目Data(C_伝票日付).mintFlag = C_ON Then
             If gudt項目Data(C_伝票日付).mintToTxtFlag = 1 Then
                 gPara基本(C_伝票日付).blnWhereFlag = True
                 ' Same YYYYMMDD conversion as the first date item. An empty or non-numeric box
@@ -369,7 +369,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 入荷日付 ----------------------------------------------------------------------
-        If gudt項目Data(C_入荷日付).mintFlag = 1 Then
+        If gudt項目Data(C_入荷日付).mintFlag = C_ON Then
             If gudt項目Data(C_入荷日付).mintToTxtFlag = 1 Then
                 gPara基本(C_入荷日付).blnWhereFlag = True
                 ' Same YYYYMMDD conversion and the same From = To rule when To is not in use.
@@ -383,7 +383,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- 発注日付 ----------------------------------------------------------------------
-        If gudt項目Data(C_発注日付).mintFlag = 1 Then
+        If gudt項目Data(C_発注日付).mintFlag = C_ON Then
             If gudt項目Data(C_発注日付).mintToTxtFlag = 1 Then
                 gPara基本(C_発注日付).blnWhereFlag = True
                 ' Same YYYYMMDD conversion. The padding rule applies, or the ordering of numbers
@@ -398,7 +398,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- ダミー１ ----------------------------------------------------------------------
-        If gudt項目Data(C_ダミー1).mintFlag = 1 Then
+        If gudt項目Data(C_ダミー1).mintFlag = C_ON Then
             If gudt項目Data(C_ダミー1).mintToTxtFlag = 1 Then
                 gPara基本(C_ダミー1).blnWhereFlag = True
                 ' The ダミー items go through the same whole-number conversion, so their boxes must
@@ -413,7 +413,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- ダミー２ ----------------------------------------------------------------------
-        If gudt項目Data(C_ダミー2).mintFlag = 1 Then
+        If gudt項目Data(C_ダミー2).mintFlag = C_ON Then
             If gudt項目Data(C_ダミー2).mintToTxtFlag = 1 Then
                 gPara基本(C_ダミー2).blnWhereFlag = True
                 gPara基本(C_ダミー2).lngFrom = CLng(txt29ダミー2From.Text)
@@ -426,7 +426,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
 
         '-- ダミー３ ----------------------------------------------------------------------
-        If gudt項目Data(C_ダミー3).mintFlag = 1 Then
+        If gudt項目Data(C_ダミー3).mintFlag = C_ON Then
             If gudt項目Data(C_ダミー3).mintToTxtFlag = 1 Then
                 gPara基本(C_ダミー3).blnWhereFlag = True
                 gPara基本(C_ダミー3).lngFrom = CLng(txt30ダミー3From.Text)

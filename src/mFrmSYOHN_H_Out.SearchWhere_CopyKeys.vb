@@ -8,7 +8,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub SubSyohn_Where_Add()
         '### 日付 01
-        If gudt項目Data(1).mintFlag = 1 Then
+        If gudt項目Data(C_日付).mintFlag = C_ON Then
             ' Slashes are removed so the dates compare as numbers, and a "yyyy/MM/dd" entry
             ' becomes an eight-digit yyyyMMdd integer. Unlike the Val calls below, CInt throws on
             ' empty or non-numeric text instead of giving 0.
@@ -20,7 +20,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### 店舗 03
-        If gudt項目Data(3).mintFlag = 1 Then
+        If gudt項目Data(C_店舗).mintFlag = C_ON Then
             ' Val reads the leading digits and returns 0 for empty or non-numeric text, so a blank
             ' store field filters on store 0 instead of failing. Store has no full-range skip, so
             ' it always adds a condition when enabled.
@@ -33,7 +33,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### 部門 06
-        If gudt項目Data(6).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = C_ON Then
             ' 0 to 9999 is the full department span, so no condition is added and every department
             ' stays in. Both ends must match exactly for the skip.
             If Val(Me.txt06部門From.Text) = 0 And Val(Me.txt06部門To.Text) = 9999 Then
@@ -46,7 +46,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### 仕入 07
-        If gudt項目Data(7).mintFlag = 1 Then
+        If gudt項目Data(C_仕入).mintFlag = C_ON Then
             ' The full supplier span is 0 to 999999. Any other pair adds a condition.
             If Val(Me.txt07仕入From.Text) = 0 And Val(Me.txt07仕入To.Text) = 999999 Then
             Else
@@ -58,7 +58,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### メーカー 08
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = C_ON Then
             ' The full maker span is 0 to 999999999.
             If Val(txt08メーカーFrom.Text) = 0 And Val(txt08メーカーTo.Text) = 999999999 Then
             Else
@@ -70,7 +70,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### クラス
-        If gudt項目Data(9).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = C_ON Then
             ' The full class span is 0 to 9999, the same width as department.
             If Val(txt09クラスFrom.Text) = 0 And Val(txt09クラスTo.Text) = 9999 Then
             Else
@@ -82,7 +82,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### 商品
-        If gudt項目Data(C_商品).mintFlag = 1 Then
+        If gudt項目Data(C_商品).mintFlag = C_ON Then
             ' The full product span is 0 to the 14-digit 99999999999999. A shorter To such as
             ' 9999999999999 still adds a condition.
             If Val(txt10商品From.Text) = 0 And Val(txt10商品To.Text) = 99999999999999 Then
@@ -95,7 +95,7 @@ Partial Public Class mFrmSYOHN_H_Out
             End If
         End If
         '### 棚番号 16
-        If gudt項目Data(16).mintFlag = 1 Then
+        If gudt項目Data(C_棚番号).mintFlag = C_ON Then
             ' The full shelf span is 0 to 99999999.
             If Val(txt16棚番号From.Text) = 0 And Val(txt16棚番号To.Text) = 99999999 Then
             Else
@@ -115,7 +115,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' the matching To box. Whatever To held before is lost.
     ''' </summary>
     Private Sub txt1日付From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt01日付From.KeyDown                    'コピーF3ｷｰ
-        If gudt項目Data(1).mintCopyFlag = 1 Then                                                      'F3検査JK153
+        If gudt項目Data(C_日付).mintCopyFlag = 1 Then                                                      'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 ' In VB, comparing a string with Nothing using = treats Nothing as "", so an empty
                 ' From box leaves To as it was.
@@ -128,7 +128,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' Like the date handler, this one has no "0" check, so a From of "0" is copied.
     ''' </summary>
     Private Sub txt2時間From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt02時間From.KeyDown                    'コピーF3ｷｰ
-        If gudt項目Data(2).mintCopyFlag = 1 Then                                                      'F3検査JK153
+        If gudt項目Data(C_時間).mintCopyFlag = 1 Then                                                      'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt02時間From.Text = Nothing Then Exit Sub
                 txt02時間To.Text = txt02時間From.Text
@@ -137,7 +137,7 @@ Partial Public Class mFrmSYOHN_H_Out
     End Sub
     '### 店舗
     Private Sub txt3店舗From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt03店舗From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(3).mintCopyFlag = 1 Then                                        'F3検査JK153
+        If gudt項目Data(C_店舗).mintCopyFlag = 1 Then                                        'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt03店舗From.Text = Nothing Then Exit Sub
                 ' Only the exact text "0" is held back, so To keeps its value for it. Entries such
@@ -148,7 +148,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt4大分類From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt04大分類From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(4).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_大分類).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt04大分類From.Text = Nothing Then Exit Sub
                 If Me.txt04大分類From.Text = "0" Then Exit Sub
@@ -157,7 +157,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt5分類From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt05分類From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(5).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_分類).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt05分類From.Text = Nothing Then Exit Sub
                 If Me.txt05分類From.Text = "0" Then Exit Sub
@@ -166,7 +166,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt6部門From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt06部門From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(6).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_部門).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt06部門From.Text = Nothing Then Exit Sub
                 If Me.txt06部門From.Text = "0" Then Exit Sub
@@ -175,7 +175,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt7仕入From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt07仕入From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(7).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_仕入).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt07仕入From.Text = Nothing Then Exit Sub
                 If Me.txt07仕入From.Text = "0" Then Exit Sub
@@ -184,7 +184,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt8メーカーFrom_KeyDown(sender As Object, e As KeyEventArgs) Handles txt08メーカーFrom.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(8).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_メーカー).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt08メーカーFrom.Text = Nothing Then Exit Sub
                 If Me.txt08メーカーFrom.Text = "0" Then Exit Sub
@@ -193,7 +193,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt9クラスFrom_KeyDown(sender As Object, e As KeyEventArgs) Handles txt09クラスFrom.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(9).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_クラス).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt09クラスFrom.Text = Nothing Then Exit Sub
                 If Me.txt09クラスFrom.Text = "0" Then Exit Sub
@@ -211,7 +211,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt11担当From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt11担当From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(11).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_担当).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt11担当From.Text = Nothing Then Exit Sub
                 If Me.txt11担当From.Text = "0" Then Exit Sub
@@ -220,7 +220,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt12顧客From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt12顧客From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(12).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_顧客).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt12顧客From.Text = Nothing Then Exit Sub
                 If Me.txt12顧客From.Text = "0" Then Exit Sub
@@ -229,7 +229,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
     End Sub
     Private Sub txt13客層From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt13客層From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(13).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_客層).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt13客層From.Text = Nothing Then Exit Sub
                 If Me.txt13客層From.Text = "0" Then Exit Sub
@@ -257,7 +257,7 @@ Partial Public Class mFrmSYOHN_H_Out
     End Sub
 
     Private Sub txt16棚番号From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt16棚番号From.KeyDown 'コピーF3ｷｰ
-        If gudt項目Data(16).mintCopyFlag = 1 Then                                                               'F3検査JK153
+        If gudt項目Data(C_棚番号).mintCopyFlag = 1 Then                                                               'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt16棚番号From.Text = Nothing Then Exit Sub
                 If Me.txt16棚番号From.Text = "0" Then Exit Sub
@@ -267,7 +267,7 @@ Partial Public Class mFrmSYOHN_H_Out
     End Sub
 
     Private Sub txt17端末番号From_KeyDown(sender As Object, e As KeyEventArgs) Handles txt17端末番号From.KeyDown                    'コピーF3ｷｰ
-        If gudt項目Data(17).mintCopyFlag = 1 Then                                                      'F3検査JK153
+        If gudt項目Data(C_端末番号).mintCopyFlag = 1 Then                                                      'F3検査JK153
             If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then
                 If Me.txt17端末番号From.Text = Nothing Then Exit Sub
                 If Me.txt17端末番号From.Text = "0" Then Exit Sub

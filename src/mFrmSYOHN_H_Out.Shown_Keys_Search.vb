@@ -21,28 +21,28 @@ Partial Public Class mFrmSYOHN_H_Out
             Exit Sub
         End If
 
-        cntTextBox(1) = Me.txt01日付From
-        cntTextBox(2) = Me.txt02時間From
-        cntTextBox(3) = Me.txt03店舗From
-        cntTextBox(4) = Me.txt04大分類From
-        cntTextBox(5) = Me.txt05分類From
-        cntTextBox(6) = Me.txt06部門From
-        cntTextBox(7) = Me.txt07仕入From
-        cntTextBox(8) = Me.txt08メーカーFrom
-        cntTextBox(9) = Me.txt09クラスFrom
+        cntTextBox(C_日付) = Me.txt01日付From
+        cntTextBox(C_時間) = Me.txt02時間From
+        cntTextBox(C_店舗) = Me.txt03店舗From
+        cntTextBox(C_大分類) = Me.txt04大分類From
+        cntTextBox(C_分類) = Me.txt05分類From
+        cntTextBox(C_部門) = Me.txt06部門From
+        cntTextBox(C_仕入) = Me.txt07仕入From
+        cntTextBox(C_メーカー) = Me.txt08メーカーFrom
+        cntTextBox(C_クラス) = Me.txt09クラスFrom
         cntTextBox(C_商品) = Me.txt10商品From
-        cntTextBox(11) = Me.txt11担当From
-        cntTextBox(12) = Me.txt12顧客From
-        cntTextBox(13) = Me.txt13客層From
+        cntTextBox(C_担当) = Me.txt11担当From
+        cntTextBox(C_顧客) = Me.txt12顧客From
+        cntTextBox(C_客層) = Me.txt13客層From
         cntTextBox(C_酒級) = Me.txt14酒級From
         cntTextBox(C_レジ番号) = Me.txt15レジ番号From
-        cntTextBox(16) = txt16棚番号From
-        cntTextBox(17) = txt17端末番号From
+        cntTextBox(C_棚番号) = txt16棚番号From
+        cntTextBox(C_端末番号) = txt17端末番号From
         cntTextBox(C_区分) = Me.txt18区分From
         cntTextBox(C_振替区分) = Me.txt19振替区分From
         cntTextBox(C_伝票番号) = Me.txt20伝票番号From
         cntTextBox(C_特売) = txt21特売From
-        cntTextBox(22) = Me.txt22委託From
+        cntTextBox(C_委託) = Me.txt22委託From
         cntTextBox(C_移動先店舗) = Me.txt23移動先店舗From
         cntTextBox(C_年月) = txt24年月From
         cntTextBox(C_伝票日付) = Me.txt25伝票日付From                      'ADD 2013/04/25 ===============BEG
@@ -335,7 +335,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
         ' Refresh forces the message to paint before the blocking query starts.
         Me.CntFP.mcntFPstrMsg = "抽出中です。"
-        Call Me.CntFP.cntsubFP_Disp(5)
+        Call Me.CntFP.cntsubFP_Disp(e_FNC.MASTER)
         Me.CntFP.Refresh()
         '項目値NEW SQL SET
         subNewSQL_Set(mintInMaster)
@@ -355,7 +355,7 @@ Partial Public Class mFrmSYOHN_H_Out
         End If
         ' The message is cleared whether or not the search succeeded.
         Me.CntFP.mcntFPstrMsg = ""
-        Call Me.CntFP.cntsubFP_Disp(5)
+        Call Me.CntFP.cntsubFP_Disp(e_FNC.MASTER)
         Me.CntFP.Refresh()
     End Sub
 
@@ -395,14 +395,14 @@ Partial Public Class mFrmSYOHN_H_Out
             If mintInMode = 0 Then
                 ' Key 12 (選択) is enabled only in mode 0, and is turned off again below when
                 ' nothing is found.
-                Fkey(12) = True
+                Fkey(F選択) = True
             End If
 
             decCnt = gDBTable.Rows.Count
 
             '検索した結果が０件の場合
             If gDBTable.Rows.Count = 0 Then
-                Fkey(12) = False
+                Fkey(F選択) = False
 
                 If gobjCommDB.FncGET_MSG(15, 15) Then
                     MsgBox(gobjCommDB.mstrMsg_1)

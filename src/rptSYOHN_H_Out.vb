@@ -32,7 +32,7 @@ Public Class rptSYOHN_H_Out
             .Add("")
             '検索条件
             For intI As Integer = 1 To 30
-                If gudt項目Data(intI).mintFlag = 1 Then
+                If gudt項目Data(intI).mintFlag = C_ON Then
                     .Add(fncPad(gudt項目Data(intI).mstrName, 12, False) & "：" & gPara基本(intI).lngFrom & " ～ " & gPara基本(intI).lngTo)
                 End If
             Next
