@@ -66,8 +66,8 @@ Partial Public Class mFrmSYOHN_H_Out
             .Refresh()
         End With
         ' Shows the code with no leading zeros. Example: CD 7 shows "7" and CD 0 shows "0".
-        Me.txt06部門From.Text = CStr(Format(CLng(wkDataRow("CD")), "####0"))
-        Me.lbl06部門NmFrom.Text = CStr(wkDataRow("NM").ToString)
+        Me.txt06部門From.Text = Format(CLng(wkDataRow("CD")), "####0")
+        Me.lbl06部門NmFrom.Text = wkDataRow("NM").ToString
         Me.SelectNextControl(Me.txt06部門From, True, True, True, True)
 
     End Sub
@@ -102,8 +102,8 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
         ' Same formatting as the From side. CD is an Integer column, so CInt holds any stored
         ' code.
-        Me.txt06部門To.Text = CStr(Format(CInt(wkDataRow("CD")), "####0"))
-        Me.lbl06部門NmTo.Text = CStr(wkDataRow("NM").ToString)
+        Me.txt06部門To.Text = Format(CInt(wkDataRow("CD")), "####0")
+        Me.lbl06部門NmTo.Text = wkDataRow("NM").ToString
         Me.SelectNextControl(Me.txt06部門To, True, True, True, True)
 
     End Sub
@@ -116,8 +116,6 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' even if it has no rows.
     ''' </summary>
     Public Sub subGetTenpoNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
 
         With gdtbTenpo
@@ -137,8 +135,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetDbnriNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbDbnri
             If gdtbDbnri.Columns.Count = 0 Then
@@ -153,8 +149,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetBunriNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbBunri
             If gdtbBunri.Columns.Count = 0 Then
@@ -169,8 +163,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetBumonNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbBumon
             If gdtbBumon.Columns.Count = 0 Then
@@ -185,8 +177,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetSiireNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbSiire
             If gdtbSiire.Columns.Count = 0 Then
@@ -201,8 +191,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetMakerNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbMaker
             If gdtbMaker.Columns.Count = 0 Then
@@ -217,8 +205,6 @@ Partial Public Class mFrmSYOHN_H_Out
         End With
     End Sub
     Private Sub subGetClassNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbClass
             If gdtbClass.Columns.Count = 0 Then
@@ -236,8 +222,6 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' The staff code is a Long key, unlike the Integer codes in the other tables.
     ''' </summary>
     Private Sub subGetTantoNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(0) As DataColumn
         With gdtbTanto
             If gdtbTanto.Columns.Count = 0 Then
@@ -257,8 +241,6 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' stores, but each pair is unique.
     ''' </summary>
     Private Sub subGetRegmfNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(1) As DataColumn
         With gdtbRegmf
             If gdtbRegmf.Columns.Count = 0 Then
@@ -278,8 +260,6 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' Two-part key MAIN plus SUB, with SUB held as a Long. Only the pair has to be unique.
     ''' </summary>
     Private Sub subGetSnameNM()
-        Dim wkstrSQL As String
-        wkstrSQL = ""
         Dim wkDataColum(1) As DataColumn
         With gdtbSname
             If gdtbSname.Columns.Count = 0 Then

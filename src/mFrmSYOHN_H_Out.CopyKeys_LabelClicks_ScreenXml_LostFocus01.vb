@@ -28,9 +28,7 @@ Partial Public Class mFrmSYOHN_H_Out
 	End Sub
 
 	Private Sub txt22委託From_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt22委託From.KeyDown
-		' The index 22 must stay equal to the one used for Xml委託 in subXml_to_項目Data, or this box
-		' reads another field's copy flag.
-		Const CONTROL_INDEX As Integer = 22
+		Const CONTROL_INDEX As Integer = C_委託
 
 		With gudt項目Data(CONTROL_INDEX)
 
@@ -231,154 +229,128 @@ Partial Public Class mFrmSYOHN_H_Out
 
 	''' <summary>
 	''' Focus is moved to the box first, so subHome_Key_Down runs with that box as the active
-	''' control. intTag must be the same index used for this field in gudt項目Data. The same rule
+	''' control. The field number passed must be the one used for this field in gudt項目Data. The same rule
 	''' holds for every label handler below.
 	''' </summary>
 	Private Sub lbl3店舗_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗.Click
-		intTag = C_店舗
-		Me.ActiveControl = txt03店舗From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt03店舗From : Call subHome_Key_Down(C_店舗)
 
 	End Sub
 
 	Private Sub lbl3店舗から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl03店舗から.Click
-		intTag = C_店舗
-		Me.ActiveControl = txt03店舗To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt03店舗To : Call subHome_Key_Down(C_店舗)
 
 	End Sub
 
 	Private Sub lbl4大分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類.Click
-		intTag = C_大分類
-		Me.ActiveControl = txt04大分類From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt04大分類From : Call subHome_Key_Down(C_大分類)
 
 	End Sub
 
 	Private Sub lbl4大分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl04大分類から.Click
-		intTag = C_大分類
-		Me.ActiveControl = txt04大分類To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt04大分類To : Call subHome_Key_Down(C_大分類)
 
 	End Sub
 
 	Private Sub lbl5分類_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類.Click
-		intTag = C_分類
-		Me.ActiveControl = txt05分類From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt05分類From : Call subHome_Key_Down(C_分類)
 
 	End Sub
 
 	Private Sub lbl5分類から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl05分類から.Click
-		intTag = C_分類
-		Me.ActiveControl = txt05分類To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt05分類To : Call subHome_Key_Down(C_分類)
 
 	End Sub
 
 	Private Sub lbl6部門_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門.Click
-		intTag = C_部門
-		Me.ActiveControl = txt06部門From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt06部門From : Call subHome_Key_Down(C_部門)
 
 	End Sub
 
 	Private Sub lbl6部門から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl06部門から.Click
-		intTag = C_部門
-		Me.ActiveControl = txt06部門To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt06部門To : Call subHome_Key_Down(C_部門)
 
 	End Sub
 
 	Private Sub lbl7仕入_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入.Click
-		intTag = C_仕入
-		Me.ActiveControl = txt07仕入From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt07仕入From : Call subHome_Key_Down(C_仕入)
 
 	End Sub
 
 	Private Sub lbl7仕入から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl07仕入から.Click
-		intTag = C_仕入
-		Me.ActiveControl = txt07仕入To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt07仕入To : Call subHome_Key_Down(C_仕入)
 
 	End Sub
 
 	Private Sub lbl8メーカー_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカー.Click
-		intTag = C_メーカー
-		Me.ActiveControl = txt08メーカーFrom : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt08メーカーFrom : Call subHome_Key_Down(C_メーカー)
 
 	End Sub
 
 
 	Private Sub lbl8メーカーから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl08メーカーから.Click
-		intTag = C_メーカー
-		Me.ActiveControl = txt08メーカーTo : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt08メーカーTo : Call subHome_Key_Down(C_メーカー)
 
 	End Sub
 
 
 	Private Sub lbl9クラス_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラス.Click
-		intTag = C_クラス
-		Me.ActiveControl = txt09クラスFrom : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt09クラスFrom : Call subHome_Key_Down(C_クラス)
 
 	End Sub
 
 	Private Sub lbl9クラスから_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl09クラスから.Click
-		intTag = C_クラス
-		Me.ActiveControl = txt09クラスTo : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt09クラスTo : Call subHome_Key_Down(C_クラス)
 
 	End Sub
 
 	Private Sub lbl10商品_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl10商品.Click
-		' C_商品 is used both here and in subXml_to_項目Data, so the lookup and the loaded definition
-		' share one index.
-		intTag = C_商品
-		Me.ActiveControl = txt10商品From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt10商品From : Call subHome_Key_Down(C_商品)
 
 	End Sub
 
 	Private Sub lbl10商品から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl10商品から.Click
-		intTag = C_商品
-		Me.ActiveControl = txt10商品To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt10商品To : Call subHome_Key_Down(C_商品)
 
 	End Sub
 
 	Private Sub lbl11担当_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当.Click
-		intTag = C_担当
-		Me.ActiveControl = txt11担当From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt11担当From : Call subHome_Key_Down(C_担当)
 
 	End Sub
 
 	Private Sub lbl11担当から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl11担当から.Click
-		intTag = C_担当
-		Me.ActiveControl = txt11担当To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt11担当To : Call subHome_Key_Down(C_担当)
 
 	End Sub
 
 	Private Sub lbl12顧客_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客.Click
-		intTag = C_顧客
-		Me.ActiveControl = txt12顧客From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt12顧客From : Call subHome_Key_Down(C_顧客)
 
 	End Sub
 
 	Private Sub lbl12顧客から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl12顧客から.Click
-		intTag = C_顧客
-		Me.ActiveControl = txt12顧客To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt12顧客To : Call subHome_Key_Down(C_顧客)
 
 	End Sub
 
 	Private Sub lbl15レジ番号_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl15レジ番号.Click
-		intTag = C_レジ番号
-		Me.ActiveControl = txt15レジ番号From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt15レジ番号From : Call subHome_Key_Down(C_レジ番号)
 
 	End Sub
 
 	Private Sub lbl15レジ番号から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl15レジ番号から.Click
-		intTag = C_レジ番号
-		Me.ActiveControl = txt15レジ番号To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt15レジ番号To : Call subHome_Key_Down(C_レジ番号)
 
 	End Sub
 
 	Private Sub lbl23移動先店舗_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl23移動先店舗.Click
-		intTag = C_移動先店舗
-		Me.ActiveControl = txt23移動先店舗From : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt23移動先店舗From : Call subHome_Key_Down(C_移動先店舗)
 
 	End Sub
 
 	Private Sub lbl23移動先店舗から_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbl23移動先店舗から.Click
-		intTag = C_移動先店舗
-		Me.ActiveControl = txt23移動先店舗To : Call subHome_Key_Down(intTag)
+		Me.ActiveControl = txt23移動先店舗To : Call subHome_Key_Down(C_移動先店舗)
 
 	End Sub
 
@@ -504,7 +476,6 @@ Partial Public Class mFrmSYOHN_H_Out
 		Call sub各項目定義変換処理(strDataArray, C_特売)
 
 		strDataArray = Split(mXml画面定義.Xml委託, ",")
-		' This literal 22 must match CONTROL_INDEX in txt22委託From_KeyDown.
 		Call sub各項目定義変換処理(strDataArray, C_委託)
 
 		strDataArray = Split(mXml画面定義.Xml移動先店舗, ",")

@@ -158,7 +158,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                 End Select
             Else
-                ' intTag here is the parameter, which hides the form field of the same name.
                 If intTag = 0 Then
                     Call subFkey_Function()
 
@@ -220,10 +219,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subOutData_Set()
         '参照されたコードのセットを行う
-        Dim Work As Integer
-
-        Work = mintInMaster
-        Select Case Work
+        Select Case mintInMaster
             Case 11
                 mblnOutFlag = True
                 mlngOutCD = CInt(dgvBody.CurrentRow.Cells(0).Value)
@@ -240,8 +236,6 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' succeed.
     ''' </summary>
     Private Sub subＣＳＶ書出処理()
-        Dim strFullName As String '出力パス名称
-
         'ダイアログへのパラメータセット
         gobjCommDB.mstrCSV_Write_Title = "商品発注マスタＣＳＶ書出し"
         If gintIniCSV_WRITE_Last = 1 Then
@@ -255,9 +249,6 @@ Partial Public Class mFrmSYOHN_H_Out
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".CSV"
 
         gobjCommDB.pfcCSV_Write_Main()
-
-        'ダイアログからのパラメータセット
-        strFullName = gobjCommDB.mstrCSV_Write_File_Name
 
         'キャンセルされた場合は何も実行しない
         Select Case gobjCommDB.mintCSV_Write_Status
@@ -365,145 +356,121 @@ Partial Public Class mFrmSYOHN_H_Out
 
     Private Sub txt3店舗From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt03店舗From.DoubleClick
 
-        intTag = C_店舗
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_店舗)
 
     End Sub
 
     Private Sub txt3店舗To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt03店舗To.DoubleClick
 
-        intTag = C_店舗
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_店舗)
     End Sub
 
     Private Sub txt4大分類From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類From.DoubleClick
 
-        intTag = C_大分類
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_大分類)
     End Sub
 
     Private Sub txt4大分類To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt04大分類To.DoubleClick
 
-        intTag = C_大分類
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_大分類)
     End Sub
 
     Private Sub txt5分類From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類From.DoubleClick
-        intTag = C_分類
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_分類)
     End Sub
 
     Private Sub txt5分類To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt05分類To.DoubleClick
 
-        intTag = C_分類
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_分類)
     End Sub
 
     Private Sub txt6部門From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門From.DoubleClick
 
-        intTag = C_部門
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_部門)
     End Sub
 
     Private Sub txt6部門To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt06部門To.DoubleClick
 
-        intTag = C_部門
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_部門)
     End Sub
 
     Private Sub txt7仕入From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入From.DoubleClick
 
-        intTag = C_仕入
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_仕入)
     End Sub
 
     Private Sub txt7仕入To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt07仕入To.DoubleClick
 
-        intTag = C_仕入
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_仕入)
     End Sub
 
     Private Sub txt8メーカーFrom_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーFrom.DoubleClick
 
-        intTag = C_メーカー
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_メーカー)
     End Sub
 
     Private Sub txt8メーカーTo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt08メーカーTo.DoubleClick
 
-        intTag = C_メーカー
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_メーカー)
     End Sub
 
     Private Sub txt9クラスFrom_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスFrom.DoubleClick
 
-        intTag = C_クラス
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_クラス)
     End Sub
 
     Private Sub txt9クラスTo_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt09クラスTo.DoubleClick
 
-        intTag = C_クラス
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_クラス)
     End Sub
 
     Private Sub txt10商品From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt10商品From.DoubleClick
 
-        intTag = C_商品
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_商品)
 
     End Sub
 
     Private Sub txt10商品To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt10商品To.DoubleClick
-        intTag = C_商品
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_商品)
     End Sub
 
     Private Sub txt11担当From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当From.DoubleClick
 
-        intTag = C_担当
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_担当)
     End Sub
 
     Private Sub txt11担当To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt11担当To.DoubleClick
-        intTag = C_担当
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_担当)
     End Sub
 
     Private Sub txt12顧客From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt12顧客From.DoubleClick
-        intTag = C_顧客
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_顧客)
 
     End Sub
 
     Private Sub txt12顧客To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt12顧客To.DoubleClick
-        intTag = C_顧客
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_顧客)
     End Sub
 
     Private Sub txt15レジ番号From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt15レジ番号From.DoubleClick
 
-        intTag = C_レジ番号
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_レジ番号)
     End Sub
 
     Private Sub txt15レジ番号To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt15レジ番号To.DoubleClick
 
-        intTag = C_レジ番号
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_レジ番号)
 
     End Sub
 
     Private Sub txt23移動先店舗From_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt23移動先店舗From.DoubleClick
 
-        intTag = C_移動先店舗
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_移動先店舗)
     End Sub
 
     Private Sub txt23移動先店舗To_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt23移動先店舗To.DoubleClick
 
-        intTag = C_移動先店舗
-        Call subHome_Key_Down(intTag)
+        Call subHome_Key_Down(C_移動先店舗)
 
     End Sub
 
@@ -581,10 +548,6 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Sub subEdit_Selection()
         '選択チェックボックス編集処理
 
-
-        mintSearchMode = 0
-        mstrSearch1 = ""
-        mstrSearch2 = ""
 
         ' From here on, any runtime error skips the failing statement and execution carries on
         ' with the next one.

@@ -59,20 +59,15 @@ Partial Public Class mFrmSYOHN_H_Out
             ' filled and then compared. The Text values are compared as strings. When both sides
             ' are in hh:mm form, text order matches clock order, e.g. "09:30" < "17:00".
             If Me.txt02時間From.Text > Me.txt02時間To.Text Then
-                Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
                 ' When FncGET_MSG returns False, mcntFPstrMsg keeps whatever text it held before.
                 ' The display, the refocus and the error flag below still happen.
-                If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                    CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+                If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                    CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
                 End If
                 Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
                 ' Focus is sent to the To field whichever side of the range was entered last.
                 Me.txt02時間To.Focus()
                 mblnERR_On = True
-
-                ' Only this local reference is cleared; gobjCommDB still refers to the same
-                ' object.
-                objCommDB = Nothing
             Else
                 ' The shared message text is emptied and shown again, so a valid range here also
                 ' blanks any text left by another field's check.
@@ -212,15 +207,12 @@ Partial Public Class mFrmSYOHN_H_Out
         ' value was copied from mstrCd. A cancelled exit skips it. The codes are compared as numbers.
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt03店舗From.Text) > Val(Me.txt03店舗To.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt03店舗To.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
@@ -341,15 +333,12 @@ Partial Public Class mFrmSYOHN_H_Out
 
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt04大分類From.Text) > Val(Me.txt04大分類To.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt04大分類To.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
@@ -463,15 +452,12 @@ Partial Public Class mFrmSYOHN_H_Out
 
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt05分類From.Text) > Val(Me.txt05分類To.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt05分類To.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
@@ -587,15 +573,12 @@ Partial Public Class mFrmSYOHN_H_Out
 
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt06部門From.Text) > Val(Me.txt06部門To.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt06部門To.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
@@ -713,15 +696,12 @@ Partial Public Class mFrmSYOHN_H_Out
 
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt07仕入From.Text) > Val(Me.txt07仕入To.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt07仕入To.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
@@ -840,15 +820,12 @@ Partial Public Class mFrmSYOHN_H_Out
 
         If mblnChk_Cancel Then
         ElseIf Val(Me.txt08メーカーFrom.Text) > Val(Me.txt08メーカーTo.Text) Then
-            Dim objCommDB As clsCommDB.mclsCommDB = gobjCommDB
-            If objCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
-                CntFP.mcntFPstrMsg = objCommDB.mstrMsg_1
+            If gobjCommDB.FncGET_MSG(e_MEG.EXTREMITY, e_MEG.EXTREMITY) = True Then
+                CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1
             End If
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)
             Me.txt08メーカーTo.Focus()
             mblnERR_On = True
-
-            objCommDB = Nothing
         Else
             CntFP.mcntFPstrMsg = ""
             Call CntFP.cntsubFP_Disp(e_FNC.MASTER)

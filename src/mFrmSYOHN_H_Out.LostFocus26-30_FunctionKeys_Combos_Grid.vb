@@ -364,7 +364,6 @@ Partial Public Class mFrmSYOHN_H_Out
 
             '処理を開始。 保存先ファイル名を取得
             .pfcCSV_Write_Main()
-            Dim strPath As String = .mstrCSV_Write_File_Name
 
             '戻り値
             Dim intRet As Integer = .mintCSV_Write_Status
@@ -424,18 +423,18 @@ Partial Public Class mFrmSYOHN_H_Out
         gcntFP.cntsubFP_Disp(e_FNC.PRINT)
 
         Select Case e
-            '１１．終了
+            '終了
             Case F終了
 
                 ' The connection is closed only when the global open flag shows it was opened.
                 If gblnDBOpen = True Then gobjCommDB.mcnnMate.Close()
                 Me.Close()
 
-                '１３．画面初期化
+                '画面初期化
             Case F中止
                 sub画面初期化()
 
-                '６．プレビュー
+                'プレビュー
             Case F印刷
 
                 'プレビュー画面を表示
@@ -444,34 +443,29 @@ Partial Public Class mFrmSYOHN_H_Out
                 ' before ShowDialog, differs between them.
                 frmNew.ShowDialog()
                 frmNew.Dispose()
-                frmNew = Nothing
 
-                '７．印刷
+                '印刷
             Case F即印刷
 
                 'プリンターへ印刷
                 gintPrintType = e_PrintType.Printer
                 frmNew.ShowDialog()
                 frmNew.Dispose()
-                frmNew = Nothing
 
-                '８．ＰＤＦ書出し
+                'ＰＤＦ書出し
             Case FＰＤＦ
-                Dim intRet As Integer = fncPDFFile_Out()
-
-                If intRet = 0 Then
+                If fncPDFFile_Out() = 0 Then
                     ' PDF output uses the raw type 3 and is reached only after a save target was
                     ' accepted with status 0.
                     gintPrintType = 3
                     frmNew.ShowDialog()
                     frmNew.Dispose()
-                    frmNew = Nothing
                 End If
 
-                '９．ＣＳＶ書出し
+                'ＣＳＶ書出し
             Case FＣＳＶ
                 subＣＳＶ書出処理()
-                '１２．確定
+                '検索
             Case F検索
                 sub検索処理()
             Case F選択
@@ -485,9 +479,6 @@ Partial Public Class mFrmSYOHN_H_Out
                 frm設定.Show(Me)
 
         End Select
-
-
-        e = 0
 
     End Sub
 
@@ -671,14 +662,8 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Sub subデータグリッド編集(ByVal blnOver As Boolean)
 
         Dim intCol As Integer           'カラム
-        Dim lngHosei As Double          '幅補正
-        Dim objTxtColumns As New DataGridViewTextBoxColumn
-        Dim intColPos As Integer = 0
-
-        Dim objButtonColumn As New DataGridViewButtonColumn
-
-        '補正用変数初期化
-        lngHosei = 0
+        Dim objTxtColumns As DataGridViewTextBoxColumn
+        Dim intColPos As Integer
 
         If blnOver = True Then
 

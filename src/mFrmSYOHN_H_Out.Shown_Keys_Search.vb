@@ -228,19 +228,10 @@ Partial Public Class mFrmSYOHN_H_Out
 
     End Sub
 
-    ''' <summary>
-    ''' The parameter intTag hides the form-level intTag of the same name.
-    ''' </summary>
     Private Sub subメモ設定(ByVal intTag As Integer)
 
-        Dim intI As Integer
-
-        intI = 0
-
-        intI = intTag
-
         ' intTag must be a valid key in gudt項目Data, or the lookup fails.
-        Me.lblMemo1.Text = gudt項目Data.Item(intI).mstrMemo1
+        Me.lblMemo1.Text = gudt項目Data.Item(intTag).mstrMemo1
 
     End Sub
 

@@ -2451,9 +2451,6 @@ Partial Public Class mFrmSYOHN_H_Out
 
     Private mTxtBox As NnsTextBox.NnsTextBox
     Private mblOutFlag As Boolean
-    Private mintSearchMode As Integer
-    Private mstrSearch1 As String
-    Private mstrSearch2 As String
     Private mblnDataGridSet As Boolean
 
 
@@ -2509,7 +2506,6 @@ Partial Public Class mFrmSYOHN_H_Out
     Private Const C_基本 As Integer = 0
     Private Const C_バラ As Integer = 1
 
-    Private intTag As Integer
     Private intSaveClassLeft As Integer
     Private intSaveClassSize As Integer
     Private intSaveMakerLeft As Integer

@@ -70,7 +70,7 @@ Public Class SearchTests
                              Dim dgv = AllControls(f).OfType(Of DataGridView)().Single()
                              lstRows.AddRange(dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value & " " & r.Cells(1).Value)))
                              dgv.CurrentCell = dgv.Rows(1).Cells(0)
-                             CType(f, Form).AcceptButton.PerformClick()
+                             f.AcceptButton.PerformClick()
                          End Sub)
                   Txt(frm, "txt07仕入From").Focus()
                   Pump(50)
@@ -86,12 +86,12 @@ Public Class SearchTests
                   Dim strMsgOpen As String = Nothing
                   Answer(Sub(f)
                              strMsgOpen = Panel(frm).mcntFPstrMsg
-                             CType(f, Form).CancelButton.PerformClick()
+                             f.CancelButton.PerformClick()
                          End Sub)
                   KeyDown(frm, Keys.Home)
                   Assert.Equal("", strMsgOpen)
 
-                  Answer(Sub(f) CType(f, Form).CancelButton.PerformClick())
+                  Answer(Sub(f) f.CancelButton.PerformClick())
                   Dim lbl = Ctl(Of Label)(frm, "lbl08メーカー")
                   lbl.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(lbl, {EventArgs.Empty})
                   Pump()
