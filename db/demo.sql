@@ -13,7 +13,7 @@ INSERT INTO REGMF VALUES (1, 1, 1, '本店レジ１'), (1, 2, 1, '駅前店レ�
 INSERT INTO SNAME VALUES (1, 14, 1, '清酒'), (1, 14, 2, '焼酎');
 INSERT INTO SETMF VALUES (1, 1, 4901000000901, '飲料ギフトセット');
 
--- products: store, code, name, 部門, 仕入, メーカー, クラス, 棚番号, 登録日, 削除日
+-- products: company, store, code, name, 部門, 仕入, メーカー, クラス, 棚番号, 登録日, 削除日
 INSERT INTO SYOHN VALUES
  (1, 1, 4901000000101, '緑茶 500ml',       10, 100, 1001, 1, 101, 20260401, 0),
  (1, 1, 4901000000102, 'ほうじ茶 500ml',   10, 100, 1001, 1, 101, 20260401, 0),

@@ -278,8 +278,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
 #Region "次工程データParameterXML格納用（常に定義）"
     ''' <summary>
-    ''' Every field is a String, so dates, times and codes must already be formatted text when
-    ''' stored here.
+    ''' Each field holds one comma-separated entry of the screen definition (INI\SYOHN_H_Out.xml).
     ''' </summary>
     Structure XmlData
         Public Xml名称 As String

@@ -154,7 +154,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subCbo05分類_FT_Set()
 
-        ' Both lists share gdtbBunri and therefore one binding position, as with the supplier
+        ' Both lists are bound to gdtbBunri, each with its own binding position, as with the supplier
         ' lists.
         With Me.cbo05分類_F
             .DataSource = ModSYOHN_H_Out_Main.gdtbBunri
@@ -255,7 +255,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subCbo04大分類_FT_Set()
 
-        ' Both lists share gdtbDbnri and therefore one binding position.
+        ' Both lists are bound to gdtbDbnri, each with its own binding position.
         With Me.cbo04大分類_F
             .DataSource = ModSYOHN_H_Out_Main.gdtbDbnri
             .DisplayMember = "NM"
@@ -356,7 +356,7 @@ Partial Public Class mFrmSYOHN_H_Out
     ''' </summary>
     Private Sub subCbo03店舗_FT_Set()
 
-        ' Both lists share gdtbTenpo and therefore one binding position.
+        ' Both lists are bound to gdtbTenpo, each with its own binding position.
         With Me.cbo03店舗_F
             .DataSource = ModSYOHN_H_Out_Main.gdtbTenpo
             .DisplayMember = "NM"

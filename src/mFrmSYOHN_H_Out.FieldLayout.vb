@@ -1146,8 +1146,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt10商品From.MaxLength = .mintNnsMaxByte
                         txt10商品To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag here is the C_商品 constant rather than the literal case number,
-                        ' so code that matches on Tag must compare against C_商品.
                         txt10商品From.Tag = C_商品
                         txt10商品To.Tag = C_商品
 
@@ -1527,7 +1525,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt14酒級From.MaxLength = .mintNnsMaxByte
                         txt14酒級To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_酒級 constant, not the case number.
                         txt14酒級From.Tag = C_酒級
                         txt14酒級To.Tag = C_酒級
 
@@ -1619,7 +1616,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt15レジ番号From.MaxLength = .mintNnsMaxByte
                         txt15レジ番号To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_レジ番号 constant, not the case number.
                         txt15レジ番号From.Tag = C_レジ番号
                         txt15レジ番号To.Tag = C_レジ番号
 
@@ -1891,7 +1887,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt18区分From.MaxLength = .mintNnsMaxByte
                         txt18区分To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_区分 constant, not the case number.
                         txt18区分From.Tag = C_区分
                         txt18区分To.Tag = C_区分
 
@@ -1983,7 +1978,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt19振替区分From.MaxLength = .mintNnsMaxByte
                         txt19振替区分To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_振替区分 constant, not the case number.
                         txt19振替区分From.Tag = C_振替区分
                         txt19振替区分To.Tag = C_振替区分
 
@@ -2076,7 +2070,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt20伝票番号From.MaxLength = .mintNnsMaxByte
                         txt20伝票番号To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_伝票番号 constant, not the case number.
                         txt20伝票番号From.Tag = C_伝票番号
                         txt20伝票番号To.Tag = C_伝票番号
 
@@ -2168,7 +2161,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt21特売From.MaxLength = .mintNnsMaxByte
                         txt21特売To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_特売 constant, not the case number.
                         txt21特売From.Tag = C_特売
                         txt21特売To.Tag = C_特売
 
@@ -2353,7 +2345,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt23移動先店舗From.MaxLength = .mintNnsMaxByte
                         txt23移動先店舗To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_移動先店舗 constant, not the case number.
                         txt23移動先店舗From.Tag = C_移動先店舗
                         txt23移動先店舗To.Tag = C_移動先店舗
 
@@ -2445,7 +2436,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt24年月From.MaxLength = .mintNnsMaxByte
                         txt24年月To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_年月 constant, not the case number.
                         txt24年月From.Tag = C_年月
                         txt24年月To.Tag = C_年月
 
@@ -2537,7 +2527,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt25伝票日付From.MaxLength = .mintNnsMaxByte
                         txt25伝票日付To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_伝票日付 constant, not the case number.
                         txt25伝票日付From.Tag = C_伝票日付
                         txt25伝票日付To.Tag = C_伝票日付
 
@@ -2627,7 +2616,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt26入荷日付From.MaxLength = .mintNnsMaxByte
                         txt26入荷日付To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_入荷日付 constant, not the case number.
                         txt26入荷日付From.Tag = C_入荷日付
                         txt26入荷日付To.Tag = C_入荷日付
 
@@ -2717,7 +2705,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt27発注日付From.MaxLength = .mintNnsMaxByte
                         txt27発注日付To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_発注日付 constant, not the case number.
                         txt27発注日付From.Tag = C_発注日付
                         txt27発注日付To.Tag = C_発注日付
 
@@ -2807,7 +2794,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt28ダミー1From.MaxLength = .mintNnsMaxByte
                         txt28ダミー1To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_ダミー1 constant, not the case number.
                         txt28ダミー1From.Tag = C_ダミー1
                         txt28ダミー1To.Tag = C_ダミー1
 
@@ -2896,7 +2882,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt29ダミー2From.MaxLength = .mintNnsMaxByte
                         txt29ダミー2To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_ダミー2 constant, not the case number.
                         txt29ダミー2From.Tag = C_ダミー2
                         txt29ダミー2To.Tag = C_ダミー2
 
@@ -2985,7 +2970,6 @@ Partial Public Class mFrmSYOHN_H_Out
                         txt30ダミー3From.MaxLength = .mintNnsMaxByte
                         txt30ダミー3To.MaxLength = .mintNnsMaxByte
 
-                        ' The Tag is the C_ダミー3 constant, not the case number.
                         txt30ダミー3From.Tag = C_ダミー3
                         txt30ダミー3To.Tag = C_ダミー3
 

@@ -4,7 +4,7 @@ Partial Public Class mFrmSYOHN_H_Out
 
     ''' <summary>
     ''' Mode 0 disables key 3 and any other mode enables it. Keys 5 to 8 are enabled only while
-    ''' mbln有効(0) is False. subFkey_Function must run afterwards to apply the array.
+    ''' mbln有効(0) is False. subFkey_Function then applies the array.
     ''' </summary>
     Private Sub subChangeState(ByVal mode As Integer)
         If mode = 0 Then

@@ -6,7 +6,7 @@ Public Class rptSYOHN_H_Out
 
     Private Shared ReadOnly Shift_JIS As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
 
-    '列ごとの書式と幅（バイト数）：一覧と同じ書式
+    '列ごとの書式（一覧と同じ）。幅は全列 C_列幅 バイト
     Private Shared ReadOnly mdicFormat As New Dictionary(Of String, String) From {
         {"TENPO", "00000"}, {"CD", "0000000000000"}, {"HKUBN", "0"}, {"HATEN", "#,##0"},
         {"HALOT", "#,##0.00"}, {"TZAIKO", "#,##0.00"}, {"ZHADATE", "0000/00/00"}, {"HATDATE", "0000/00/00"}}

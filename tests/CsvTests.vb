@@ -1,4 +1,4 @@
-''' <summary>J7: F8 writes the search result to a CSV file.</summary>
+''' <summary>F8 writes the search result to a CSV file.</summary>
 Public Class CsvTests
     Inherits TestBase
 

@@ -1,4 +1,4 @@
-''' <summary>J13: a calling program opens the screen in lookup mode and gets the chosen row back.</summary>
+''' <summary>A calling program opens the screen in lookup mode and gets the chosen row back.</summary>
 Public Class LookupModeTests
     Inherits TestBase
 

@@ -1,4 +1,4 @@
-''' <summary>J8 to J10: F5 preview, F6 print and F7 PDF of the report.</summary>
+''' <summary>F5 preview, F6 print and F7 PDF of the report.</summary>
 Public Class ReportTests
     Inherits TestBase
 

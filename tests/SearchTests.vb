@@ -1,4 +1,4 @@
-''' <summary>J2 to J6, J11, J12, J14: condition entry, lookups, search, reset, exit and keys.</summary>
+''' <summary>Condition entry, lookups, search, reset, exit and keys.</summary>
 Public Class SearchTests
     Inherits TestBase
 

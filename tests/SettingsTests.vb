@@ -1,4 +1,4 @@
-''' <summary>J15: the settings screen opens from 設定 (Shift+F5) behind the supervisor password.</summary>
+''' <summary>The settings screen opens from 設定 (Shift+F5) behind the supervisor password.</summary>
 Public Class SettingsTests
     Inherits TestBase
 

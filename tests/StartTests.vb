@@ -1,4 +1,4 @@
-''' <summary>J1: the start of the program and its error paths.</summary>
+''' <summary>The start of the program and its error paths.</summary>
 Public Class StartTests
     Inherits TestBase
 

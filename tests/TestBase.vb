@@ -63,7 +63,7 @@ Public MustInherit Class TestBase
         Pump(100)
     End Sub
 
-    ''' <summary>A key pressed on control ctl (the form sees it first, as KeyPreview is on).</summary>
+    ''' <summary>Raises the KeyDown event of control ctl (pass the form to reach its own handler).</summary>
     Protected Sub KeyDown(ByVal ctl As Control, ByVal keyData As Keys)
         ctl.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(ctl, {New KeyEventArgs(keyData)})
         Pump(100)

@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds and runs the tests: MariaDB started and loaded from db/, the xunit console runner under
-# Mono on an Xvfb screen with openbox. Prints "N passed, N failed" last.
+# Mono on an Xvfb screen with openbox. Prints "N passed, N failed, N skipped" last.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 db/start.sh
