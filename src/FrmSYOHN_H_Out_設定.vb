@@ -48,7 +48,7 @@ Partial Public Class FrmSYOHN_H_Out_設定
             Fkey(intLop) = Me.CntFP.mcntFPintF_FUNC(intLop)
         Next
 
-        Me.CntFP.cntsubFP_Disp((1))
+        Me.CntFP.cntsubFP_Disp(1)
         ' Runs last, after the key panel is set up. A wrong password closes the form.
         Call sub処理開始()
     End Sub
